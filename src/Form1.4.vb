@@ -1,0 +1,724 @@
+Imports System.IO
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' When True, each quote download ends with a warning that signals are not valid.
+    ''' </summary>
+    Private NagOnBackTest As Boolean
+    ''' <summary>
+    ''' Set to True before rows from files are appended and read after each Button4 call. False
+    ''' stops the run.
+    ''' </summary>
+    Private GlobalAppendSuccess As Boolean
+
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents ABTableBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox6 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox32 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox33 As System.Windows.Forms.TextBox
+    Friend WithEvents DateTimePicker4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox35 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents Date1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NTCloseDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NTAdjCloseDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents JDSUCloseDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents JDSUAdjCloseDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cash1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Signal1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    ''' <summary>
+    ''' Appends the rows of NT.csv and JDSU.csv to the trade history one day at a time through the
+    ''' Button4 handler. Returns False if a file cannot be opened, the line counts differ, a row is
+    ''' blank, or the two dates disagree. Rows appended before the failure stay in the history.
+    ''' </summary>
+    Private Function UpdateDatabaseFromFiles() As Boolean
+        Const MyNewLine As String = vbLf
+        Const MyDelimeter As String = ","
+
+        Dim ANTCsv As System.IO.StreamReader
+
+        Dim ANT As Array
+
+        Dim ArrayAAdate As System.Collections.ArrayList
+        Dim ArrayANTdate As System.Collections.ArrayList
+        Dim ArrayANT As System.Collections.ArrayList
+
+        ArrayAAdate = New Collections.ArrayList
+        ArrayANTdate = New Collections.ArrayList
+        ArrayANT = New Collections.ArrayList
+
+        Dim AJDSU As Array
+
+        Dim ArrayJDSUdate As System.Collections.ArrayList
+        Dim ArrayJDSU As System.Collections.ArrayList
+        Dim ArrayJDSUAdj As System.Collections.ArrayList
+
+        ArrayJDSUdate = New Collections.ArrayList
+        ArrayJDSU = New Collections.ArrayList
+        ArrayJDSUAdj = New Collections.ArrayList
+
+        Dim AfileLines As String
+        Dim AfileLinesSplit As Array
+
+        Dim Apath As String
+        Dim AmyString As String
+        Dim Amyindex As Integer
+
+        Dim AindexANTdate As Integer
+        Dim AindexANT As Integer
+
+        Dim AindexJDSUdate As Integer
+
+        Dim Temp_Date As String
+        Dim Temp_NTClose As String
+        Dim Temp_NTAdjClose As String
+        Dim Temp_JDSUDate As String
+        Dim Temp_JDSUClose As String
+        Dim Temp_JDSUAdjClose As String
+
+        Dim Success As Boolean
+
+        Success = True
+
+        ' Load .csv file into cells.
+        ' NT first.
+
+        Apath = "C:\dbLongShortSignal\Temp_csv\NT.csv"
+
+        Try
+            ANTCsv = System.IO.File.OpenText(Apath)
+        Catch ex As SystemException
+            Success = False
+        End Try
+
+        AfileLines = ANTCsv.ReadToEnd()
+        ANTCsv.Close()
+
+        ' Lines are split on vbLf only. The loop stops one short of the last piece, so text after
+        ' the final line feed is never read. Each line needs at least seven comma fields, or
+        ' reading field 6 throws.
+        AfileLinesSplit = Split(AfileLines, MyNewLine)
+        For Amyindex = 0 To UBound(AfileLinesSplit) - 1
+            AmyString = AfileLinesSplit(Amyindex)
+            ANT = Split(AmyString, MyDelimeter)
+            ' Field 0 is kept as the date, field 4 as the close and field 6 as the adjusted close.
+            ArrayAAdate.Add(ANT(0))
+            ArrayANT.Add(ANT(4))
+            ArrayANTdate.Add(ANT(6))
+        Next Amyindex
+
+        AindexANTdate = UBound(AfileLinesSplit) - 1
+        For AindexANT = AindexANTdate To 1 Step -1
+            Temp_NTClose = ArrayAAdate.Item(AindexANT)
+            Temp_NTClose = ArrayANT.Item(AindexANT)
+        Next AindexANT
+
+        ' Load .csv file into cells.
+        ' JDSU second.
+
+        Apath = "C:\dbLongShortSignal\Temp_csv\JDSU.csv"
+
+        Try
+            ANTCsv = System.IO.File.OpenText(Apath)
+        Catch ex As SystemException
+            Success = False
+        End Try
+
+        AfileLines = ANTCsv.ReadToEnd()
+
+        AfileLinesSplit = Split(AfileLines, MyNewLine)
+        For Amyindex = 0 To UBound(AfileLinesSplit) - 1
+            AmyString = AfileLinesSplit(Amyindex)
+            AJDSU = Split(AmyString, MyDelimeter)
+            ArrayJDSUdate.Add(AJDSU(0))
+            ArrayJDSU.Add(AJDSU(4))
+            ArrayJDSUAdj.Add(AJDSU(6))
+        Next Amyindex
+        ANTCsv.Close()
+
+        AindexJDSUdate = UBound(AfileLinesSplit) - 1
+        ' Both files must have the same number of lines, otherwise nothing is appended.
+        If AindexANTdate <> AindexJDSUdate Then
+            Success = False
+        Else
+            ' Set before the loop. It is read after each Button4 call, and a False value ends the
+            ' run.
+            GlobalAppendSuccess = True
+            ' NT is first because it has the trading history.
+            For AindexANT = AindexANTdate To 1 Step -1
+                Try
+                    Temp_Date = ArrayAAdate.Item(AindexANT)
+                    Temp_NTClose = ArrayANT.Item(AindexANT)
+                    Temp_NTAdjClose = ArrayANTdate.Item(AindexANT)
+                    Temp_JDSUDate = ArrayJDSUdate.Item(AindexANT)
+                    Temp_JDSUClose = ArrayJDSU.Item(AindexANT)
+                    Temp_JDSUAdjClose = ArrayJDSUAdj.Item(AindexANT)
+                Catch ex As SystemException
+                    Success = False
+                    GoTo Done
+                End Try
+                ' Each row is vetted before the controls are touched, so a bad row stops the run
+                ' without being appended. Dates compare as text, so both files must write them
+                ' identically.
+                If Temp_Date = "" Or Temp_NTClose = "" Or Temp_JDSUDate = "" Or _
+                Temp_JDSUClose = "" Or Temp_NTAdjClose = "" Or Temp_JDSUAdjClose = "" Or _
+                Temp_Date <> Temp_JDSUDate Then
+                    Success = False
+                    GoTo Done
+                End If
+                ' The row goes through the same entry controls as manual input, then the Button4
+                ' handler runs as if clicked.
+                TextBox2.Text = Temp_NTClose
+                TextBox3.Text = Temp_JDSUClose
+                TextBox33.Text = Temp_NTAdjClose
+                TextBox32.Text = Temp_JDSUAdjClose
+                ' The date text is converted with the current culture's date rules.
+                DateTimePicker4.Value = Temp_Date
+
+                Button4_Click(Nothing, Nothing)
+                If GlobalAppendSuccess = False Then
+                    GoTo Done
+                End If
+            Next AindexANT
+        End If
+Done:
+
+        Return Success
+    End Function
+
+    ''' <summary>
+    ''' Downloads one delayed quote per symbol. The quote is appended to the trade history only when
+    ''' both quotes carry the same date, on or after the last history row.
+    ''' </summary>
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+
+        Dim ANTCsv As System.IO.StreamReader
+
+        Dim ANTdelayed As Array
+        Dim JDSUdelayed As Array
+
+        Dim ArrayANTdelayed As System.Collections.ArrayList
+        Dim ArrayJDSUdelayed As System.Collections.ArrayList
+
+        Dim AfileLines As String
+
+        Dim Apath As String
+
+        Dim HTTPreqReportedSuccess As Boolean
+
+        Dim URL As String
+        Dim Delimeter As String
+
+        Dim ANTclose As String
+        Dim JDSUclose As String
+
+        Dim ANTdate As String
+        Dim JDSUdate As String
+
+        Dim DownloadSuccess_NT As Boolean
+        Dim DownloadSuccess_JDSU As Boolean
+
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+
+        Apath = "C:\dbLongShortSignal\Temp_csv\NTdelayed.csv"
+        URL = "http://download.finance.yahoo.com/d/quotes.csv?s=NT" & _
+        "&f=sl1d1t1c1ohgv&e=.csv"
+
+        DownloadSuccess_NT = True
+        DownloadSuccess_JDSU = True
+
+        HTTPreqReportedSuccess = False
+        Try
+            ' An exception and a False return both count as a failed download.
+            If HTTPreq(URL, Apath) Then
+                HTTPreqReportedSuccess = True
+            End If
+        Catch ex As Exception
+            DownloadSuccess_NT = False
+            HTTPreqReportedSuccess = False
+        Finally
+            If HTTPreqReportedSuccess = False Then
+                DownloadSuccess_NT = False
+            End If
+        End Try
+
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+
+        Apath = "C:\dbLongShortSignal\Temp_csv\JDSUdelayed.csv"
+        URL = "http://download.finance.yahoo.com/d/quotes.csv?s=JDSU" & _
+        "&f=sl1d1t1c1ohgv&e=.csv"
+
+        HTTPreqReportedSuccess = False
+        Try
+            If HTTPreq(URL, Apath) Then
+                HTTPreqReportedSuccess = True
+            End If
+        Catch ex As Exception
+            DownloadSuccess_JDSU = False
+            HTTPreqReportedSuccess = False
+        Finally
+            If HTTPreqReportedSuccess = False Then
+                DownloadSuccess_JDSU = False
+            End If
+        End Try
+
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+
+        ' Both quotes are needed, and one failure stops before any file is read.
+        If DownloadSuccess_NT = False Or DownloadSuccess_JDSU = False Then
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            System.Windows.Forms.MessageBox.Show("Unable to reach Yahoo server.")
+            Exit Sub
+        Else
+            DownloadSuccess_NT = True
+            DownloadSuccess_JDSU = True
+        End If
+
+        ArrayJDSUdelayed = New Collections.ArrayList
+        ArrayANTdelayed = New Collections.ArrayList
+
+        Delimeter = ","
+
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+
+        ' Load NT delayed .csv file into Array;
+        Apath = "C:\dbLongShortSignal\Temp_csv\NTdelayed.csv"
+
+        Try
+            ANTCsv = System.IO.File.OpenText(Apath)
+        Catch ex As SystemException
+            DownloadSuccess_NT = False
+        End Try
+
+        AfileLines = ANTCsv.ReadToEnd()
+        ANTCsv.Close()
+
+        ' The quote is one comma-separated line. Field 1 is used as the price and field 2 as the
+        ' date, which arrives in double quotes.
+        ANTdelayed = Split(AfileLines, Delimeter)
+        ANTclose = ANTdelayed(1)
+        ANTdate = ANTdelayed(2)
+
+        ' Load JDSU delayed .csv file into Array;
+        System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+        Apath = "C:\dbLongShortSignal\Temp_csv\JDSUdelayed.csv"
+
+        Try
+            ANTCsv = System.IO.File.OpenText(Apath)
+        Catch ex As SystemException
+            DownloadSuccess_JDSU = False
+        End Try
+
+        AfileLines = ANTCsv.ReadToEnd()
+        ANTCsv.Close()
+
+        JDSUdelayed = Split(AfileLines, Delimeter)
+        JDSUclose = JDSUdelayed(1)
+        JDSUdate = JDSUdelayed(2)
+
+        'Download succes or failure is known for each file now.
+
+        'Remaining task:
+        ' Check dates, create signal.
+        ' Delete temp .csv files.
+
+        Dim NewDateStr As String
+        Dim TempDate As Object
+
+        Dim NewPriceDate As Date
+
+        Dim HoldFunctionalDate As Date
+        ' Calculate number of trading days missing (if any)
+        Dim Num_of_Days_Since_Trade_History_Was_Updated As Long
+        Dim MyCase As Integer
+
+        Dim LastTradeHistoryDateNT As DateTime
+
+        Dim LastRow As Integer
+        LastRow = Me.ABTableBindingSource.Count
+        ' The last row of the binding source is taken as the latest history day.
+        LastTradeHistoryDateNT = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
+        ' Do NOT use time values.
+        LastTradeHistoryDateNT = LastTradeHistoryDateNT.Date
+
+        ' Strip the quotes around the downloaded date.
+        NewDateStr = ANTdate
+        ' Drops the first and last character, so a 10-character value with its quotes becomes 8
+        ' characters.
+        NewDateStr = Mid(NewDateStr, 2)
+        TempDate = Len(NewDateStr)
+        NewDateStr = Mid(NewDateStr, 1, TempDate - 1)
+
+        NewPriceDate = NewDateStr
+        ' Do NOT use time values.
+        NewPriceDate = NewPriceDate.Date
+        HoldFunctionalDate = DateTimePicker4.Value
+        ' Also prevent spurious date changes for other purposes.
+        HoldFunctionalDate = HoldFunctionalDate.Date
+
+        ' Criteria for updating:
+        MyCase = 0
+        Num_of_Days_Since_Trade_History_Was_Updated = 0
+
+        Dim defaultDate As Integer
+
+        defaultDate = 1
+        ' These are calendar days, not trading days. History ending on a Friday with a Monday
+        ' quote gives 3.
+        Num_of_Days_Since_Trade_History_Was_Updated = DateDiff(DateInterval.DayOfYear, LastTradeHistoryDateNT, NewPriceDate)
+
+        If DownloadSuccess_NT = False Or DownloadSuccess_JDSU = False Then
+            MyCase = 1
+        End If
+        ' With defaultDate at 1, a Monday quote counts as a gap only above 4 days and any other
+        ' weekday only above 2. Each test overwrites MyCase, so order matters: the equal-date
+        ' tests at the end win over every gap, weekend and download case.
+        If Num_of_Days_Since_Trade_History_Was_Updated > 3 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Monday Then
+            MyCase = 2
+        End If
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Tuesday Then
+            MyCase = 3
+        End If
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Wednesday Then
+            MyCase = 4
+        End If
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Thursday Then
+            MyCase = 5
+        End If
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Friday Then
+            MyCase = 6
+        End If
+        If NewPriceDate.DayOfWeek = DayOfWeek.Saturday Then
+            MyCase = 7
+        End If
+        If NewPriceDate.DayOfWeek = DayOfWeek.Sunday Then
+            MyCase = 8
+        End If
+        If ANTdate = JDSUdate And LastTradeHistoryDateNT = NewPriceDate Then
+            MyCase = 9
+        End If
+        If ANTdate = JDSUdate And LastTradeHistoryDateNT < NewPriceDate Then
+            MyCase = 10
+        End If
+
+        ' MyCase 0 appends nothing but still removes the files and shows the warning. Cases 1 to 8
+        ' exit without the warning.
+        Select Case MyCase
+            Case 1 To 8
+                Call RidFiles()
+
+                DateTimePicker4.Value = HoldFunctionalDate
+                System.Windows.Forms.Cursor.Current = Cursors.Default
+                Exit Sub
+            Case 9
+                ' We want to repeat a trading day's ave price if we are getting it .. 
+                '       primarily because data is unavailable.
+                TextBox2.Text = ANTclose
+                TextBox3.Text = JDSUclose
+                TextBox33.Text = ANTclose
+                TextBox32.Text = JDSUclose
+                DateTimePicker4.Value = NewPriceDate
+                Call Button4_Click(sender, e)
+
+            Case 10
+                ' The quote has a single price, so it fills both the close and the adjusted close
+                ' fields, as in case 9.
+                TextBox2.Text = ANTclose
+                TextBox3.Text = JDSUclose
+                TextBox33.Text = ANTclose
+                TextBox32.Text = JDSUclose
+                DateTimePicker4.Value = NewPriceDate
+                Call Button4_Click(sender, e)
+
+        End Select
+
+        ' Restores the date the user had set before the download, whichever case ran.
+        DateTimePicker4.Value = HoldFunctionalDate
+        Call RidFiles()
+
+        System.Windows.Forms.Cursor.Current = Cursors.Default
+
+        ' Display a warning that the user is using data before they have performed a back test and click signal recommended button.
+        If NagOnBackTest = True Then
+            Const StrQ As String = "Signals are not valid until Back Test is run." & vbLf & vbCr & _
+            vbCr & "This message will repeat until Back Test is run. "
+
+            System.Windows.Forms.MessageBox.Show(StrQ, "Back Test Signal Warning", _
+            MessageBoxButtons.OK, MessageBoxIcon.Exclamation, _
+            MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Computes how many NT and JDSU shares to trade from the last signal, the cash of the row
+    ''' before the last, ComboBox5 and ComboBox6.
+    ''' </summary>
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+
+        ' Any error, such as an empty combo box, a non-numeric cell or a history with fewer than
+        ' two rows, ends the handler and leaves the outputs as they were.
+        On Error GoTo Done
+
+        Dim TempMyRow As String
+
+        Dim SignalAppSignal As Integer
+
+        Dim CashBegin As Double
+
+        Dim NumOfUnitsDouble As Double
+        Dim NumOfUnitsStr As String
+        Dim PriceOfNTShareStr As String
+        Dim PriceOfNTShareDouble As Double
+
+        Dim PriceOfJDSUShareDouble As Double
+        Dim PriceOfJDSUShareStr As String
+
+        Dim TempPriceOfNTShareDouble As Double
+        Dim TempPriceOfJDSUShareDouble As Double
+        Dim CostOfNTShare As Object
+        Dim CostOfJDSUShare As Object
+
+        Dim Value_If_TextBox5_Is_Active As Double
+        Dim Value_If_ComboBox6_Is_Active As Double
+
+        Dim LastRow As Integer
+
+        LastRow = Me.ABTableBindingSource.Count
+        TempMyRow = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastRow - 1).Value
+
+        NumOfUnitsStr = ComboBox5.SelectedItem
+        NumOfUnitsDouble = NumOfUnitsStr
+
+        PriceOfJDSUShareStr = ComboBox6.SelectedItem
+        PriceOfJDSUShareDouble = PriceOfJDSUShareStr
+
+        Dim InvestCash As Object
+
+        Dim CashBase As Double
+        CashBegin = 0
+
+        ' ABtable should be the Trade History Table (ideally)
+        PriceOfNTShareStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 2).Value
+        PriceOfNTShareDouble = PriceOfNTShareStr
+        CashBase = PriceOfNTShareStr
+
+        PriceOfNTShareStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 1).Value
+
+        SignalAppSignal = 0
+        ' Signal text must match exactly, spacing included. Any other text gives zero shares.
+        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
+        If TempMyRow = "100% Cash" Then SignalAppSignal = 3
+
+        Select Case SignalAppSignal
+            Case 0
+                'Do_Nothing
+                CashBegin = 0
+            Case 1
+                ' All three signals start from the cash of the row before the last.
+                CashBegin = PriceOfNTShareDouble
+            Case 2
+                CashBegin = PriceOfNTShareDouble
+            Case 3
+                CashBegin = CashBase
+        End Select
+
+        ' The ComboBox5 amount is taken off the cash before it is split.
+        InvestCash = CashBegin - NumOfUnitsDouble
+
+        Dim today_NTclose As String
+        Dim today_JDSUclose As String
+        today_NTclose = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        today_JDSUclose = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+
+        TempPriceOfNTShareDouble = today_NTclose
+        TempPriceOfJDSUShareDouble = today_JDSUclose
+        ' ComboBox6 is added to each close as a per-share cost.
+        CostOfNTShare = TempPriceOfNTShareDouble + PriceOfJDSUShareDouble
+        CostOfJDSUShare = TempPriceOfJDSUShareDouble + PriceOfJDSUShareDouble
+
+        SignalAppSignal = 0
+        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
+        If TempMyRow = "100% Cash" Then SignalAppSignal = 3
+
+        Select Case SignalAppSignal
+            Case 0
+                'Do_Nothing
+                Value_If_ComboBox6_Is_Active = 0
+                Value_If_TextBox5_Is_Active = 0
+            Case 1, 2, 3
+                ' Half of the cash goes to each leg. With 10,000 cash, 0 from ComboBox5, and an NT
+                ' close of 4.90 plus 0.10 cost, the count is 5,000 / 5.00 = 1,000 shares.
+                Value_If_ComboBox6_Is_Active = (0.5 * InvestCash) / (CostOfNTShare)
+                Value_If_TextBox5_Is_Active = (0.5 * InvestCash) / (CostOfJDSUShare)
+        End Select
+
+        ' Cash below the ComboBox5 amount would give negative counts, so they are floored at 0.
+        If Value_If_ComboBox6_Is_Active < 0 Then Value_If_ComboBox6_Is_Active = 0
+        If Value_If_TextBox5_Is_Active < 0 Then Value_If_TextBox5_Is_Active = 0
+
+        ' Generate Sell Short Text for Number_of_units
+        SignalAppSignal = 0
+        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
+
+        Select Case SignalAppSignal
+            Case 0
+                'Do_Nothing
+                TextBox35.Text = " "
+                TextBox34.Text = " "
+                TextBox35.Visible = False
+                TextBox34.Visible = False
+            Case 1
+                TextBox35.Text = "Buy"
+                TextBox34.Text = "Sell Short"
+                TextBox35.Visible = True
+                TextBox34.Visible = True
+            Case 2
+                'Do_Sell_Short
+                TextBox35.Text = "Sell Short"
+                TextBox34.Text = "Buy"
+                TextBox35.Visible = True
+                TextBox34.Visible = True
+
+        End Select
+
+        ' Shows one decimal with thousands separators, so 1000 becomes "1,000.0". The NT count
+        ' goes to TextBox27 and the JDSU count to TextBox28.
+        TextBox27.Text = Format(Value_If_ComboBox6_Is_Active, "###,###,###,###,##0.0")
+        TextBox28.Text = Format(Value_If_TextBox5_Is_Active, "###,###,###,###,##0.0")
+        Exit Sub
+
+Done:
+        On Error GoTo 0
+    End Sub
+
+    ''' <summary>
+    ''' Re-enters the last history row with both NT prices raised by 0.01 and the JDSU prices
+    ''' unchanged, then appends it through Button4 with that row's date.
+    ''' </summary>
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+
+        Const Prices_Day As Double = 0.01
+
+        Dim ADate As Date
+        Dim HoldFunctionalDate As Date
+
+        Dim Today_NTClose As String
+        Dim Prices_NTClose As Double
+        Dim Today_NTAdjClose As String
+        Dim Prices_NTAdjClose As Double
+        Dim Today_JDSUClose As String
+        Dim Prices_JDSU As Double
+        Dim Today_JDSUAdjClose As String
+        Dim Prices_JDSUAdjClose As Double
+
+        Dim Durable_Index As Integer
+        Dim IterateDate As String
+        Dim Err_boolean_for_count_maths As Boolean
+
+        Dim LastRow As Integer
+        Dim LastRow2 As Integer
+        LastRow2 = Me.ABTableBindingSource.Count - 1
+        LastRow = LastRow2 + 1
+        ' Preserve day and time information.
+        HoldFunctionalDate = DateTimePicker4.Value
+        ADate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
+        ' Do NOT use time values.
+        ADate = ADate.Date
+        IterateDate = ADate.ToString
+        Durable_Index = 0
+
+        ' Finds the last space among the first 15 characters of the date text. The text is then
+        ' cut just before it, which drops the time part. If those 15 characters hold no space,
+        ' Durable_Index stays 0 and nothing is kept.
+        Err_boolean_for_count_maths = Mid(IterateDate, 1, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 0
+        Err_boolean_for_count_maths = Mid(IterateDate, 2, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 1
+        Err_boolean_for_count_maths = Mid(IterateDate, 3, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 2
+        Err_boolean_for_count_maths = Mid(IterateDate, 4, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 3
+        Err_boolean_for_count_maths = Mid(IterateDate, 5, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 4
+        Err_boolean_for_count_maths = Mid(IterateDate, 6, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 5
+        Err_boolean_for_count_maths = Mid(IterateDate, 7, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 6
+        Err_boolean_for_count_maths = Mid(IterateDate, 8, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 7
+        Err_boolean_for_count_maths = Mid(IterateDate, 9, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 8
+        Err_boolean_for_count_maths = Mid(IterateDate, 10, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 9
+        Err_boolean_for_count_maths = Mid(IterateDate, 11, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 10
+        Err_boolean_for_count_maths = Mid(IterateDate, 12, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 11
+        Err_boolean_for_count_maths = Mid(IterateDate, 13, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 12
+        Err_boolean_for_count_maths = Mid(IterateDate, 14, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 13
+        Err_boolean_for_count_maths = Mid(IterateDate, 15, 1) = " "
+        If Err_boolean_for_count_maths = True Then Durable_Index = 14
+
+        IterateDate = Mid(IterateDate, 1, Durable_Index)
+
+        DateTimePicker4.Value = IterateDate
+
+        Today_NTClose = " "
+        Today_JDSUClose = " "
+        Today_NTAdjClose = " "
+        Today_JDSUAdjClose = " "
+
+        Today_NTClose = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_NTAdjClose = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_JDSUClose = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_JDSUAdjClose = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+
+        Prices_NTClose = Today_NTClose
+        Prices_NTAdjClose = Today_NTAdjClose
+        Prices_JDSU = Today_JDSUClose
+        Prices_JDSUAdjClose = Today_JDSUAdjClose
+
+        Prices_NTClose = Prices_NTClose + Prices_Day
+        Prices_NTAdjClose = Prices_NTAdjClose + Prices_Day
+        ' Str always writes a period as the decimal mark and puts a leading space before
+        ' non-negative numbers, so 5.01 becomes " 5.01".
+        Today_NTClose = Str(Prices_NTClose)
+        Today_NTAdjClose = Str(Prices_NTAdjClose)
+        Today_JDSUClose = Str(Prices_JDSU)
+        Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
+
+        'Simulate user entry. 1/3
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_NTClose
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_NTAdjClose
+
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_JDSUClose
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_JDSUAdjClose
+
+        'Simulate user entry. 2/3
+        TextBox2.Text = Today_NTClose
+        TextBox3.Text = Today_JDSUClose
+        TextBox33.Text = Today_NTAdjClose
+        TextBox32.Text = Today_JDSUAdjClose
+
+        'Simulate user entry. 3/3
+        Call Button4_Click(sender, e)
+
+        ' Restores the date the user had set before the re-entry.
+        DateTimePicker4.Value = HoldFunctionalDate
+
+    End Sub
+End Class

@@ -1,0 +1,550 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Holds the last value passed to ButtonsEnabled.
+    ''' </summary>
+    Private GlobalProgramEnabled As Boolean
+
+    Friend WithEvents SaveButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents SharesNTDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SharesDSUDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Value1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
+        Dim i As Integer
+        i = ABTableBindingSource.Count() - 1
+        Dim j As Integer
+        j = i + 1
+        Dim delta As Double
+        delta = -0.01
+        Dim DateSaver As DateTime
+        DateSaver = DateTimePicker4.Value
+        Dim d1 As DateTime
+        ' j - 1 equals Count - 1, the last row. With an empty binding source the index is -1,
+        ' which the grid rejects.
+        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
+        d1 = d1.Date()
+
+        Dim j2 As String
+        j2 = d1.ToString
+        Dim j5 As Integer
+        j5 = 0
+        ' Finds the last space within the first 15 characters of the culture-formatted date so the
+        ' time part is cut off. For example, a text whose first space is its 9th character and
+        ' whose next space lies beyond the 15th gives j5 = 8 and keeps the first 8 characters. If
+        ' no space falls in that range, j5 stays 0 and the empty string cannot be converted to a
+        ' date.
+        If Mid(j2, 1, 1) = " " Then j5 = 0
+        If Mid(j2, 2, 1) = " " Then j5 = 1
+        If Mid(j2, 3, 1) = " " Then j5 = 2
+        If Mid(j2, 4, 1) = " " Then j5 = 3
+        If Mid(j2, 5, 1) = " " Then j5 = 4
+        If Mid(j2, 6, 1) = " " Then j5 = 5
+        If Mid(j2, 7, 1) = " " Then j5 = 6
+        If Mid(j2, 8, 1) = " " Then j5 = 7
+        If Mid(j2, 9, 1) = " " Then j5 = 8
+        If Mid(j2, 10, 1) = " " Then j5 = 9
+        If Mid(j2, 11, 1) = " " Then j5 = 10
+        If Mid(j2, 12, 1) = " " Then j5 = 11
+        If Mid(j2, 13, 1) = " " Then j5 = 12
+        If Mid(j2, 14, 1) = " " Then j5 = 13
+        If Mid(j2, 15, 1) = " " Then j5 = 14
+
+        j2 = Mid(j2, 1, j5)
+        ' Points the picker at the last row's date while Button4_Click runs. The picker's earlier
+        ' value is kept in DateSaver and restored afterwards.
+        DateTimePicker4.Value = j2
+
+
+        Dim n1s As String
+        n1s = " "
+        Dim n4sString As String
+        n4sString = " "
+
+        Dim n1ns As String
+        n1ns = " "
+        Dim n4nsString As String
+        n4nsString = " "
+
+        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
+        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
+        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        Dim n1 As Double
+        n1 = n1s
+        Dim n1n As Double
+        n1n = n1ns
+
+        Dim n4 As Double
+        n4 = n4sString
+        Dim n4n As Double
+        n4n = n4nsString
+
+        ' Only the NT close and NT adjusted close move by delta.
+        n1 = n1 + delta
+        n1n = n1n + delta
+
+        ' Str always writes a period as the decimal separator and a leading space for non-negative
+        ' numbers, so Str(12.34) gives " 12.34". The JDSU values are written back unchanged apart
+        ' from this reformatting.
+        n1s = Str(n1)
+        n1ns = Str(n1n)
+        n4sString = Str(n4)
+        n4nsString = Str(n4n)
+
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+
+        TextBox2.Text = n1s
+        TextBox3.Text = n4sString
+        TextBox33.Text = n1ns
+        TextBox32.Text = n4nsString
+
+        Button4_Click(sender, e)
+        DateTimePicker4.Value = DateSaver
+    End Sub
+
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+
+        Dim i As Integer
+        i = ABTableBindingSource.Count() - 1
+        Dim j As Integer
+        j = i + 1
+
+        Dim delta As Double
+        ' Same steps as Button20_Click, with a step of +0.1.
+        delta = 0.1
+        Dim DateSaver As DateTime
+        DateSaver = DateTimePicker4.Value
+        Dim d1 As DateTime
+        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
+        d1 = d1.Date()
+
+        Dim j2 As String
+        j2 = d1.ToString
+        Dim j5 As Integer
+        j5 = 0
+        If Mid(j2, 1, 1) = " " Then j5 = 0
+        If Mid(j2, 2, 1) = " " Then j5 = 1
+        If Mid(j2, 3, 1) = " " Then j5 = 2
+        If Mid(j2, 4, 1) = " " Then j5 = 3
+        If Mid(j2, 5, 1) = " " Then j5 = 4
+        If Mid(j2, 6, 1) = " " Then j5 = 5
+        If Mid(j2, 7, 1) = " " Then j5 = 6
+        If Mid(j2, 8, 1) = " " Then j5 = 7
+        If Mid(j2, 9, 1) = " " Then j5 = 8
+        If Mid(j2, 10, 1) = " " Then j5 = 9
+        If Mid(j2, 11, 1) = " " Then j5 = 10
+        If Mid(j2, 12, 1) = " " Then j5 = 11
+        If Mid(j2, 13, 1) = " " Then j5 = 12
+        If Mid(j2, 14, 1) = " " Then j5 = 13
+        If Mid(j2, 15, 1) = " " Then j5 = 14
+
+        j2 = Mid(j2, 1, j5)
+        DateTimePicker4.Value = j2
+
+        Dim n1s As String
+        n1s = " "
+        Dim n4sString As String
+        n4sString = " "
+
+        Dim n1ns As String
+        n1ns = " "
+        Dim n4nsString As String
+        n4nsString = " "
+
+        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
+        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
+        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        Dim n1 As Double
+        n1 = n1s
+        Dim n1n As Double
+        n1n = n1ns
+
+        Dim n4 As Double
+        n4 = n4sString
+        Dim n4n As Double
+        n4n = n4nsString
+
+        n1 = n1 + delta
+        n1n = n1n + delta
+
+        n1s = Str(n1)
+        n1ns = Str(n1n)
+        n4sString = Str(n4)
+        n4nsString = Str(n4n)
+
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+
+        TextBox2.Text = n1s
+        TextBox3.Text = n4sString
+        TextBox33.Text = n1ns
+        TextBox32.Text = n4nsString
+
+        Button4_Click(sender, e)
+        DateTimePicker4.Value = DateSaver
+    End Sub
+
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+        Dim i As Integer
+        i = ABTableBindingSource.Count() - 1
+        Dim j As Integer
+        j = i + 1
+
+        Dim delta As Double
+        ' Same steps as Button20_Click, with a step of -0.1.
+        delta = -0.1
+        Dim DateSaver As DateTime
+        DateSaver = DateTimePicker4.Value
+        Dim d1 As DateTime
+        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
+        d1 = d1.Date()
+
+        Dim j2 As String
+        j2 = d1.ToString
+        Dim j5 As Integer
+        j5 = 0
+        If Mid(j2, 1, 1) = " " Then j5 = 0
+        If Mid(j2, 2, 1) = " " Then j5 = 1
+        If Mid(j2, 3, 1) = " " Then j5 = 2
+        If Mid(j2, 4, 1) = " " Then j5 = 3
+        If Mid(j2, 5, 1) = " " Then j5 = 4
+        If Mid(j2, 6, 1) = " " Then j5 = 5
+        If Mid(j2, 7, 1) = " " Then j5 = 6
+        If Mid(j2, 8, 1) = " " Then j5 = 7
+        If Mid(j2, 9, 1) = " " Then j5 = 8
+        If Mid(j2, 10, 1) = " " Then j5 = 9
+        If Mid(j2, 11, 1) = " " Then j5 = 10
+        If Mid(j2, 12, 1) = " " Then j5 = 11
+        If Mid(j2, 13, 1) = " " Then j5 = 12
+        If Mid(j2, 14, 1) = " " Then j5 = 13
+        If Mid(j2, 15, 1) = " " Then j5 = 14
+
+        j2 = Mid(j2, 1, j5)
+        DateTimePicker4.Value = j2
+
+        Dim n1s As String
+        n1s = " "
+        Dim n4sString As String
+        n4sString = " "
+
+        Dim n1ns As String
+        n1ns = " "
+        Dim n4nsString As String
+        n4nsString = " "
+
+        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
+        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
+        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+
+        Dim n1 As Double
+        n1 = n1s
+        Dim n1n As Double
+        n1n = n1ns
+
+        Dim n4 As Double
+        n4 = n4sString
+        Dim n4n As Double
+        n4n = n4nsString
+
+        n1 = n1 + delta
+        n1n = n1n + delta
+
+        n1s = Str(n1)
+        n1ns = Str(n1n)
+        n4sString = Str(n4)
+        n4nsString = Str(n4n)
+
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+
+        TextBox2.Text = n1s
+        TextBox3.Text = n4sString
+        TextBox33.Text = n1ns
+        TextBox32.Text = n4nsString
+
+        Button4_Click(sender, e)
+        DateTimePicker4.Value = DateSaver
+    End Sub
+
+    Private Sub BindingNavigator1_RefreshItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigator1.RefreshItems
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Timer1.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Switches every feature button and Save together and records the state in
+    ''' GlobalProgramEnabled.
+    ''' </summary>
+    Private Sub ButtonsEnabled(ByVal ButtonBoo As Boolean)
+
+        GlobalProgramEnabled = ButtonBoo
+
+
+        Button12.Enabled = ButtonBoo
+        Button2.Enabled = ButtonBoo
+        Button3.Enabled = ButtonBoo
+        Button18.Enabled = ButtonBoo
+        Button13.Enabled = ButtonBoo
+        Button19.Enabled = ButtonBoo
+        Button20.Enabled = ButtonBoo
+        Button21.Enabled = ButtonBoo
+        Button22.Enabled = ButtonBoo
+        Button24.Enabled = ButtonBoo
+        Button25.Enabled = ButtonBoo
+        Button27.Enabled = ButtonBoo
+        Button28.Enabled = ButtonBoo
+        Button6.Enabled = ButtonBoo
+        SaveButton.Enabled = ButtonBoo
+
+        If ButtonBoo = True Then
+            TextBox14.BackColor = Color.LightGreen
+            ' Masks the entered password once it is accepted.
+            TextBox14.Text = "**************"
+        Else
+            Dim message As String
+            message = "Valid Password not found." & Chr(10) & Chr(13) & Chr(13) & "Buttons" & _
+                " will be disabled until a Valid Password is installed. " & Chr(10) & Chr(13) & Chr(13) & _
+                "Click the Password Page to a install a Valid Password."
+            ' ServiceNotification shows the box on the active desktop, even when this form is not
+            ' in front.
+            MessageBox.Show(message, "Invalid Password", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1, _
+            MessageBoxOptions.ServiceNotification)
+        End If
+
+    End Sub
+    Private Function AppendOrNot() As Boolean
+        Dim Proceed As Boolean
+        Dim DateSaver As DateTime
+        DateSaver = DateTimePicker4.Value
+        DateSaver = DateSaver.Date()
+        Dim GridDate As DateTime
+        Dim rownumber As Integer
+        ' RowCount - 2 skips the trailing new-entry row and reads the last data row. This assumes
+        ' that row is shown.
+        rownumber = DataGridView1.RowCount - 2
+
+        GridDate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", rownumber).Value
+        ' A date equal to the last grid date is rejected, because the picker date must be strictly
+        ' later. The picker's time of day is dropped first.
+        If GridDate >= DateSaver Then
+            Proceed = False
+            MessageBox.Show("Cannot Append.  Selected date must be newer than last date in grid.")
+        Else
+            Proceed = True
+        End If
+        Return Proceed
+
+    End Function
+
+
+
+    ''' <summary>
+    ''' Searches for the starting cash in row 0 that makes the value in row x equal RequestValue.
+    ''' Each pass runs Button2_Click twice, once at guess and once at guess + 0.1, then takes a
+    ''' Newton step using the forward-difference slope.
+    ''' </summary>
+    Private Function Newton(ByVal x As Integer, ByVal RequestValue As Double, ByVal iterations As Integer) As Double
+        Dim delta As Double
+        Dim startguess As Double
+        startguess = 10000
+        delta = 0.1
+        Dim fofguessplusdelta As Double
+        Dim fprimeofguess As Double
+        Dim guess As Double
+
+        Dim fofguess As Double
+        DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", 0).Value = 0
+        DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", 0).Value = 0
+        DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = "10000"
+        DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = "10000"
+        Dim StringOutputValue As String
+        StringOutputValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+        Dim OutputValue As Double
+        OutputValue = StringOutputValue
+
+        Dim Guess1 As String
+        Dim valGuess1 As Double
+        Dim fofguess1plusdelta As Double
+
+        guess = startguess
+        ' After the last pass, row 0 and row x hold the results of the guess + delta run, not of
+        ' the updated guess.
+        For n = 1 To iterations
+            ' Row 0 is reset to all cash and no shares before every run, so the two runs differ
+            ' only in starting cash.
+            DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", 0).Value = 0
+            DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", 0).Value = 0
+            DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = CStr(guess)
+            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = CStr(guess)
+
+            Call Button2_Click(Nothing, Nothing)
+            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            valGuess1 = Guess1
+            ' This holds the perturbed input guess + delta, not a function value.
+            fofguess1plusdelta = guess + delta
+
+            DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", 0).Value = 0
+            DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", 0).Value = 0
+            DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = CStr(fofguess1plusdelta)
+            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = CStr(fofguess1plusdelta)
+
+            Call Button2_Click(Nothing, Nothing)
+            Dim StringOutputValuefofguessplusdelta As String
+            StringOutputValuefofguessplusdelta = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            Dim OutputValuefofguessplusdelta As Double
+            OutputValuefofguessplusdelta = StringOutputValuefofguessplusdelta
+            ' Example: guess 10000 gives 12000 and guess 10000.1 gives 12000.12, so the slope is
+            ' 1.2. For a target of 15000 the next guess is 10000 + 3000 / 1.2 = 12500.
+            fprimeofguess = (OutputValuefofguessplusdelta - valGuess1) / delta
+            ' If both runs give the same value, the slope is zero and guess becomes infinite or
+            ' NaN.
+            fofguess = guess - (valGuess1 - RequestValue) / fprimeofguess
+            guess = fofguess
+        Next
+
+    End Function
+    ''' <summary>
+    ''' Nudges row 0 cash in 0.01 steps, at most ten of them, so cash ends within 0.10 of its
+    ''' starting value.
+    ''' </summary>
+    Private Sub Refine(ByVal x As Integer, ByVal RequestValue As Double)
+        Dim adj As Double
+        Dim Cash As String
+        Dim valCash As Double
+        Cash = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value
+        valCash = Cash
+        Dim Guess1 As String
+        Dim valGuess1 As Double
+        Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+        valGuess1 = Guess1
+
+        Dim diff As Double
+        Dim diff1 As Double
+        diff = valGuess1 - RequestValue
+        Dim cashadj As Double
+        Dim cashadjStr As String
+        ' The step direction is fixed once, from the sign of the first difference.
+        If diff > 0 Then adj = -0.01 Else adj = 0.01
+        cashadj = valCash + adj
+        ' This implicit conversion uses the current culture, unlike Str.
+        cashadjStr = cashadj
+        DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = cashadjStr
+        Call Button2_Click(Nothing, Nothing)
+        Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+        valGuess1 = Guess1
+        diff1 = valGuess1 - RequestValue
+
+        ' This compares signed differences, so a step is kept only if it lowers the value at row
+        ' x. Otherwise the previous cash is restored and Button2_Click reruns, so the grid matches
+        ' the restored cash.
+        If diff1 >= diff Then
+            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Cash
+            Call Button2_Click(Nothing, Nothing)
+            Exit Sub
+        End If
+
+        For x2 = 1 To 9
+            Cash = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value
+            valCash = Cash
+            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            valGuess1 = Guess1
+            diff = valGuess1 - RequestValue
+            cashadj = valCash + adj
+            cashadjStr = cashadj
+            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = cashadjStr
+            DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = cashadjStr
+
+            Call Button2_Click(Nothing, Nothing)
+            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            valGuess1 = Guess1
+            diff1 = valGuess1 - RequestValue
+
+            If diff1 >= diff Then
+                DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Cash
+                DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = Cash
+
+                Call Button2_Click(Nothing, Nothing)
+                Exit Sub
+            End If
+        Next
+        Exit Sub
+    End Sub
+
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Clipboard.Clear()
+        Clipboard.SetText("support@mail.example")
+    End Sub
+
+    Private Function HTTPreq(ByVal urlToGet As String, ByVal FilePathFileNameWhereToPutFile As String) As Boolean
+
+        Dim exists As Boolean
+        Dim FileLen As Long
+        Try
+
+            ' Removing any earlier file first means a leftover copy cannot pass the existence
+            ' check below. Errors such as a missing file are ignored.
+            My.Computer.FileSystem.DeleteFile(FilePathFileNameWhereToPutFile)
+        Catch ex As Exception
+
+        End Try
+        HTTPreq = False
+        Try
+            ' The arguments are no credentials, a progress dialog, a 100000 ms timeout, and
+            ' overwrite enabled. Cancelling the dialog throws, so any failure or cancel returns
+            ' False.
+            My.Computer.Network.DownloadFile(urlToGet, FilePathFileNameWhereToPutFile, "", "", True, 100000, True, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+        Catch ex As Exception
+            Exit Function
+        End Try
+        exists = My.Computer.FileSystem.FileExists(FilePathFileNameWhereToPutFile)
+        FileLen = My.Computer.FileSystem.GetFileInfo(FilePathFileNameWhereToPutFile).Length
+        ' An empty download counts as failure.
+        If (exists = True) And (FileLen > 0) Then
+            HTTPreq = True
+        Else
+            HTTPreq = False
+        End If
+        Exit Function
+    End Function
+
+    Private Sub ABTableBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ABTableBindingSource.CurrentChanged
+
+    End Sub
+End Class

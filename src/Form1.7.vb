@@ -1,0 +1,493 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private GlobalThreshold As Double
+    Private GlobalFRTC As Double
+
+    Private NeutralToCloseLongForGain As Double
+    Private VeryLowToCloseLongForLoss As Double
+    Private NeutralToCloseShortForGain As Double
+    Private VeryHighToCloseShortForLoss As Double
+    Private DaysLocked As Integer
+
+    Friend WithEvents DRDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FRDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+
+
+    ''' <summary>
+    ''' Works out one grid row's ratio, bands, signal, holdings, cash and value from the current
+    ''' adjusted closes and from an earlier grid row. Results go back through the ByRef parameters.
+    ''' </summary>
+    Public Sub Button2Clone(ByVal AppendOrReplace As Integer, _
+                            ByVal LastNavigatorRow As Integer, _
+                            ByVal apDate As Date, _
+                            ByVal apNT As Double, _
+                            ByVal apNTAdjClose As Double, _
+                            ByVal apNTAdjFactor As Double, _
+                            ByVal apJD As Double, _
+                            ByVal apJDSUAdjClose As Double, _
+                            ByVal apJDSUAdjFactor As Double, _
+                            ByRef apQtyNT As Double, _
+                            ByRef apQtyJD As Double, _
+                            ByRef apCash As Double, _
+                            ByRef apVal As Double, _
+                            ByRef apStr As String, _
+                            ByRef apDR As Double, _
+                            ByRef apLo As Double, _
+                            ByRef apFR As Double, _
+                            ByRef apHi As Double, _
+                            ByRef ForCol As Color, _
+                            ByRef BackCol As Color)
+
+        ' Any runtime error skips all outputs and the settings save. One example is a row index
+        ' below zero when LastNavigatorRow is too small for the chosen offset.
+        On Error GoTo ErrorHandler
+
+        Dim apDRTC As Double = GlobalFRTC
+        Dim apThreshold As Double = GlobalThreshold
+
+        Dim apCnt As Integer = ABTableBindingSource.Count - 1
+
+        Dim apSig As Object
+        Dim apJDlastAdjCloseCorrect As Object
+        Dim apNTlastAdjCloseCorrect As Object
+        Dim apQtyJDlast As Object
+        Dim apQtyNTlast As Object
+        Dim apCashlast As Object
+
+        Dim apFR4 As Integer
+        Dim apFR3 As Object
+        Dim apFR2 As Object
+        Dim apFR1 As Object
+
+        Dim apDRlast As Object
+        Dim apMidP2 As Object
+        Dim apLoP2 As Object
+        Dim apHiP2 As Object
+        Dim apLoP3 As Object
+        Dim apHiP3 As Object
+        Dim apLoThreshold As Object
+        Dim apHiThreshold As Object
+
+        Dim apJDQty As Object
+        Dim apNTQty As Object
+        Dim apCash1 As Object
+
+        Dim apVal1 As Object
+        Dim apVal2 As Object
+        Dim apJDPrc1 As Object
+        Dim apNTPrc1 As Object
+
+        Dim apTrd As Object
+        Dim apExp As Object
+
+        Dim apSig3 As Object
+        Dim apSig1 As Object
+
+        Dim apTmp As Object
+
+        Dim apString1 As Object
+
+        apSig = apThreshold
+
+        apSig1 = 5
+        apSig3 = apCnt + 1
+
+        apJDQty = 0
+        apNTQty = 0
+
+        apFR4 = 2
+        apFR2 = 0
+        apFR3 = 0
+
+        apJDPrc1 = apJDSUAdjClose
+        apNTPrc1 = apNTAdjClose
+
+        ' A value of 1 takes the prior state from the row one above LastNavigatorRow, and 2 from
+        ' two rows above. Any other value reads no prior row.
+        If AppendOrReplace = 1 Then
+
+            apFR3 = 1
+
+        End If
+
+        If AppendOrReplace = 2 Then
+
+            apFR3 = 2
+
+        End If
+
+        Dim apString As Object = "x"
+
+        Select Case apFR3
+
+            Case 1
+
+                apJDlastAdjCloseCorrect = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apNTlastAdjCloseCorrect = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+
+                apQtyJDlast = DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apQtyNTlast = DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+
+                apCashlast = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apVal1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apString = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apDRlast = DataGridView1.Item("DRDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apFR2 = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+
+            Case 2
+
+                apJDlastAdjCloseCorrect = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apNTlastAdjCloseCorrect = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+
+                apQtyJDlast = DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apQtyNTlast = DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+
+                apCashlast = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apVal1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apString = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apDRlast = DataGridView1.Item("DRDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apFR2 = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+
+        End Select
+
+
+
+        ' Today's ratio is JDSU over NT. Every band and exit test below compares this one value.
+        apMidP2 = apJDSUAdjClose / apNTAdjClose
+
+        ' This is exponential smoothing, where the FR cell of the prior row is the base. Example:
+        ' prior FR 2.0, weight 0.1, ratio 2.5 gives 2.0 + 0.1 * 0.5 = 2.05.
+        apFR1 = apFR2 + (apDRTC * (apMidP2 - apFR2))
+
+        ' The threshold is a percentage of the smoothed ratio. Example: FR 2.05 with a threshold
+        ' of 5 gives bands 1.9475 and 2.1525.
+        apLoP2 = apFR1 * (1 - (apThreshold / 100))
+        apHiP2 = apFR1 * (1 + (apThreshold / 100))
+
+        apTrd = ((apSig / 100) * apFR1)
+
+
+        ' This uses the prior row's value, so it must follow the row read. While that value stays
+        ' at or below 10, the lock is reset to 5 on every call.
+        If apVal1 <= 10.0 Then
+
+            DaysLocked = 5
+
+        End If
+
+        ' The lock must be set before this choice so that a fresh lock applies to this same row.
+        ' When unlocked, the sign of the prior JDSU shares picks the state: zero is flat, positive
+        ' is long ratio and negative is short ratio.
+        If DaysLocked > 0 Then apFR3 = 1
+        If ((apQtyJDlast = 0) And (DaysLocked = 0)) = True Then apFR3 = 2
+        If ((apQtyJDlast > 0) And (DaysLocked = 0)) = True Then apFR3 = 3
+        If ((apQtyJDlast < 0) And (DaysLocked = 0)) = True Then apFR3 = 4
+
+        Select Case apFR3
+
+            Case 1
+
+                ' While locked, positions and cash carry over unchanged and are only revalued at
+                ' today's prices.
+                apJDQty = apQtyJDlast
+                apQtyJD = apJDQty
+                apNTQty = apQtyNTlast
+                apQtyNT = apNTQty
+                apCash1 = apCashlast
+                apCash = apCash1
+                apVal2 = apCash1 + (apJDQty * apJDPrc1) + (apNTQty * apNTPrc1)
+                apVal = apVal2
+
+                apString1 = "Locked: " & Str(DaysLocked) & " Days"
+                apStr = apString1
+                ForCol = Color.White
+                BackCol = Color.Black
+
+                ' The label shows the count before this decrement. A lock of 5 therefore shows 5
+                ' down to 1, and the next call picks a state from the shares.
+                DaysLocked = DaysLocked - 1
+
+            Case 2
+
+                ' When flat, the position opens only at or beyond a band. Strictly inside both
+                ' bands it stays all cash.
+                If (apMidP2 > apLoP2) And (apMidP2 < apHiP2) Then apTmp = 1
+
+                If (apMidP2 <= apLoP2) Then apTmp = 2
+
+                If (apMidP2 >= apHiP2) Then apTmp = 3
+
+                Select Case apTmp
+
+                    Case 1
+
+                        apQtyJD = 0
+                        apQtyNT = 0
+                        apCash = apCashlast
+                        apVal = apVal1
+                        apStr = "100% Cash"
+                        ForCol = Color.Black
+                        BackCol = Color.Honeydew
+
+                    Case 2
+
+                        apExp = TradingExpense(LastNavigatorRow, 1, apCashlast)
+
+                        ' Half of the cash left after the expense goes long JDSU and half goes
+                        ' short NT. The two legs cancel, so the value equals cash minus expense.
+                        ' Example: cash 1000, expense 10 gives 495 per leg and a value of 990.
+                        apJDQty = (0.5 * (apCashlast - apExp)) / apJDPrc1
+                        apQtyJD = apJDQty
+                        apNTQty = (-0.5 * (apCashlast - apExp)) / apNTPrc1
+                        apQtyNT = apNTQty
+
+                        apCash1 = apCashlast - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1 + (apJDQty * apJDPrc1) + (apNTQty * apNTPrc1)
+                        apVal = apVal2
+
+                        apString1 = "Buy Ratio: Open"
+                        apStr = apString1
+                        ForCol = Color.Red
+                        BackCol = Color.LightCyan
+
+                        apLoThreshold = apLoP2
+                        ' Exit levels are fixed here at entry and kept in fields, not recomputed
+                        ' each day. The profit target is the fair ratio on the opening day.
+                        NeutralToCloseLongForGain = apFR1
+
+                        ' The stop is the target mirrored about the entry ratio, so it sits as far
+                        ' below the entry as the target sits above. Example: FR 2.05 with entry
+                        ' 1.9 gives 1.75.
+                        VeryLowToCloseLongForLoss = (2 * apMidP2) - (apFR1)
+
+
+                    Case 3
+
+                        apExp = TradingExpense(LastNavigatorRow, 2, apCashlast)
+
+                        ' This mirrors the long open: short JDSU, long NT, each half of the cash
+                        ' after the expense.
+                        apJDQty = (-0.5 * (apCashlast - apExp)) / apJDPrc1
+                        apQtyJD = apJDQty
+                        apNTQty = (0.5 * (apCashlast - apExp)) / apNTPrc1
+                        apQtyNT = apNTQty
+
+                        apCash1 = apCashlast - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1 + (apJDQty * apJDPrc1) + (apNTQty * apNTPrc1)
+                        apVal = apVal2
+
+                        apString1 = "Sell Ratio:Open"
+                        apStr = apString1
+                        ForCol = Color.Red
+                        BackCol = Color.Beige
+
+                        apHiThreshold = apHiP2
+                        NeutralToCloseShortForGain = apFR1
+
+                        ' The stop sits as far above the entry as the target sits below. Example:
+                        ' FR 2.05 with entry 2.2 gives 2.35.
+                        VeryHighToCloseShortForLoss = (2 * apMidP2) - (apFR1)
+
+                End Select
+
+            Case 3
+
+                ' These compare against the levels set when the long opened. They do not use
+                ' today's bands.
+                If (apMidP2 > VeryLowToCloseLongForLoss) And (apMidP2 < NeutralToCloseLongForGain) Then
+                    apTmp = 1
+                End If
+
+                If (apMidP2 >= NeutralToCloseLongForGain) Then
+                    apTmp = 2
+                End If
+
+                If (apMidP2 <= VeryLowToCloseLongForLoss) Then
+                    apTmp = 3
+                End If
+
+                Select Case apTmp
+
+                    Case 1
+
+                        apJDQty = apQtyJDlast
+                        apQtyJD = apJDQty
+                        apNTQty = apQtyNTlast
+                        apQtyNT = apNTQty
+                        apCash = apCashlast
+                        apVal2 = apCashlast + (apJDQty * apJDPrc1) + (apNTQty * apNTPrc1)
+                        apVal = apVal2
+
+                        apString1 = "Hold Positions"
+                        apStr = apString1
+                        ForCol = Color.Black
+                        BackCol = Color.LightCyan
+
+                    Case 2
+
+                        ' The second argument tells TradingExpense which of the six trade kinds
+                        ' this is: 1 and 2 are opens, 3 to 6 are closes.
+                        apExp = TradingExpense(LastNavigatorRow, 3, apCashlast)
+
+                        apJDQty = 0
+                        apQtyJD = apJDQty
+                        apNTQty = 0
+                        apQtyNT = apNTQty
+                        ' Closing turns both legs into cash at today's prices. The short leg has
+                        ' negative shares, so it subtracts its buy-back cost.
+                        apCash1 = apCashlast + (apQtyJDlast * apJDPrc1) + (apQtyNTlast * apNTPrc1) - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1
+                        apVal = apVal2
+
+                        apStr = "Close: Profit"
+                        ForCol = Color.Black
+                        BackCol = Color.LightGreen
+
+                        DaysLocked = 0
+
+                    Case 3
+
+                        apExp = TradingExpense(LastNavigatorRow, 4, apCashlast)
+
+                        apJDQty = 0
+                        apQtyJD = apJDQty
+                        apNTQty = 0
+                        apQtyNT = apNTQty
+                        apCash1 = apCashlast + (apQtyJDlast * apJDPrc1) + (apQtyNTlast * apNTPrc1) - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1
+                        apVal = apVal2
+
+                        apStr = "Close: Loss"
+                        ForCol = Color.Red
+                        BackCol = Color.Yellow
+
+                        ' A stop-loss exit locks trading for 5 days. The shares are now zero, so
+                        ' the state after the lock is flat.
+                        DaysLocked = apSig1
+
+                End Select
+
+
+            Case 4
+
+                apLoP3 = NeutralToCloseShortForGain
+                apHiP3 = VeryHighToCloseShortForLoss
+
+
+                ' These compare against the levels set when the short opened.
+                If (apMidP2 > NeutralToCloseShortForGain) And (apMidP2 < VeryHighToCloseShortForLoss) Then
+                    apTmp = 1
+                End If
+
+                If (apMidP2 <= NeutralToCloseShortForGain) Then
+                    apTmp = 2
+                End If
+
+                If (apMidP2 >= VeryHighToCloseShortForLoss) Then
+                    apTmp = 3
+                End If
+
+                Select Case apTmp
+
+                    Case 1
+
+                        apJDQty = apQtyJDlast
+                        apQtyJD = apJDQty
+                        apNTQty = apQtyNTlast
+                        apQtyNT = apNTQty
+                        apCash = apCashlast
+                        apVal2 = apCashlast + (apJDQty * apJDPrc1) + (apNTQty * apNTPrc1)
+                        apVal = apVal2
+
+                        apString1 = "Hold Positions"
+                        apStr = apString1
+                        ForCol = Color.Black
+                        BackCol = Color.Beige
+
+                    Case 2
+
+                        apExp = TradingExpense(LastNavigatorRow, 5, apCashlast)
+
+                        apJDQty = 0
+                        apQtyJD = apJDQty
+                        apNTQty = 0
+                        apQtyNT = apNTQty
+                        apCash1 = apCashlast + (apQtyJDlast * apJDPrc1) + (apQtyNTlast * apNTPrc1) - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1
+                        apVal = apVal2
+
+                        apStr = "Close: Profit"
+                        ForCol = Color.Black
+                        BackCol = Color.LightGreen
+
+                        DaysLocked = 0
+
+                    Case 3
+
+                        apExp = TradingExpense(LastNavigatorRow, 6, apCashlast)
+
+                        apJDQty = 0
+                        apQtyJD = apJDQty
+                        apNTQty = 0
+                        apQtyNT = apNTQty
+                        apCash1 = apCashlast + (apQtyJDlast * apJDPrc1) + (apQtyNTlast * apNTPrc1) - apExp
+                        apCash = apCash1
+                        apVal2 = apCash1
+                        apVal = apVal2
+
+                        apStr = "Close: Loss"
+                        ForCol = Color.Red
+                        BackCol = Color.Yellow
+
+                        DaysLocked = apSig1
+
+                End Select
+
+
+
+        End Select
+
+
+        ' Ratio, bands and fair ratio are returned in every state, so the FR chain of the
+        ' following row keeps going through locks and holds.
+        apDR = apMidP2
+        apLo = apLoP2
+        apFR = apFR1
+        apHi = apHiP2
+
+        ' The exit levels and lock count live only in fields, so they are saved on every call to
+        ' carry them to the next run.
+        My.Settings.NeutralToCloseLongForGainMS = NeutralToCloseLongForGain
+        My.Settings.VeryLowToCloseLongForLossMS = VeryLowToCloseLongForLoss
+
+        My.Settings.NeutralToCloseShortForGainMS = NeutralToCloseShortForGain
+        My.Settings.VeryHighToCloseShortForLossMS = VeryHighToCloseShortForLoss
+
+        My.Settings.DaysLockedMS = DaysLocked
+
+        My.Settings.Save()
+        ABTableBindingSource.MoveLast()
+        Exit Sub
+
+ErrorHandler:
+        ' On error, the first row's cash is set to 1000 and the grid is opened for editing.
+        DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = 1000.0
+        DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
+        On Error GoTo 0
+
+    End Sub
+
+    Private Sub TextBox13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox13.Click
+
+
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members, so an instance carries no data or behaviour.
+''' </summary>
+Class ReadCsv
+End Class

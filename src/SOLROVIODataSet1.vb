@@ -1,0 +1,6 @@
+Partial Class SOLROVIODataSet1
+    Partial Class FeaturesDataTable
+
+    End Class
+
+End Class
