@@ -9,6 +9,14 @@ Partial Public Class Form1
     Private NeutralToCloseShortForGain As Double
     Private VeryHighToCloseShortForLoss As Double
     Private DaysLocked As Integer
+    ''' <summary>
+    ''' True while Form1_Load restores the combo boxes, so Button8 does not write them back.
+    ''' </summary>
+    Private DisableButton8 As Boolean
+    ''' <summary>
+    ''' The six combo indexes now stored in the Features table, passed to its Update as originals.
+    ''' </summary>
+    Private Aorg, Borg, Corg, Dorg, Eorg, Forg As Short
 
     Friend WithEvents DRDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents FRDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -487,6 +495,66 @@ ErrorHandler:
 
 
 
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.FeaturesTableAdapter.Fill(Me.SOLROVIODataSet1.Features)
+        Call LoadButton_Click(sender, e)
+
+        DisableButton8 = True
+        Aorg = FeaturesTableAdapter.QueryCombo1IndexInFeaturesTable()
+        Borg = FeaturesTableAdapter.QueryCombo2IndexInFeaturesTable()
+        Corg = FeaturesTableAdapter.QueryCombo3IndexInFeaturesTable()
+        Dorg = FeaturesTableAdapter.QueryCombo4IndexInFeaturesTable()
+        Eorg = FeaturesTableAdapter.QueryCombo5IndexInFeaturesTable()
+        Forg = FeaturesTableAdapter.QueryCombo6IndexInFeaturesTable()
+        ComboBox1.SelectedIndex = Aorg
+        ComboBox2.SelectedIndex = Borg
+        ComboBox3.SelectedIndex = Corg
+        ComboBox5.SelectedIndex = Eorg
+        ComboBox6.SelectedIndex = Forg
+        DisableButton8 = False
+
+        MaskedTextBox1.Text = My.Settings.ResetInitialCashStrMS
+        MaskedTextBox2.Text = My.Settings.ValueToSynchronizeBackTestStrMS
+        DateTimePicker1.Value = My.Settings.DateToSynchronizeBackTestMS
+        DateTimePicker5.Value = My.Settings.ReportFromDateMS
+        DateTimePicker6.Value = My.Settings.ReportToDateMS
+        TextBox40.Text = My.Settings.NameMS
+        NagOnBackTest = My.Settings.NagOnBackTestMS
+        NeutralToCloseLongForGain = My.Settings.NeutralToCloseLongForGainMS
+        VeryLowToCloseLongForLoss = My.Settings.VeryLowToCloseLongForLossMS
+        NeutralToCloseShortForGain = My.Settings.NeutralToCloseShortForGainMS
+        VeryHighToCloseShortForLoss = My.Settings.VeryHighToCloseShortForLossMS
+        DaysLocked = My.Settings.DaysLockedMS
+        GlobalThreshold = 5
+        GlobalFRTC = 0.1
+
+        If QualifyNumericStr14(My.Settings.CID14NumericStr) = False Then
+            My.Settings.CID14NumericStr = CreateNowStringOf14NumericChrs()
+            My.Settings.Save()
+        End If
+        TextBox13.Text = Change14NumericsTo14Alphas(My.Settings.CID14NumericStr)
+        If Change14NumericsTo14Alphas(My.Settings.Numeric14ChrPWDstr) = Make14ChrAlphaPasswordFrom14ChrAlphaComputerID(TextBox13.Text) Then
+            ButtonsEnabled(True)
+        Else
+            ButtonsEnabled(False)
+        End If
+    End Sub
+
+    Private Sub LoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadButton.Click
+        ' Mono's grid starts a pending new row when its list runs empty, and that row would stay in
+        ' the table after the fill. The new-row line is switched off while the table is refilled.
+        DataGridView1.AllowUserToAddRows = False
+        Me.ABTableTableAdapter.Fill(Me.SOLROVIODataSet.ABTable)
+        DataGridView1.AllowUserToAddRows = True
+        LoadDataBaseColors()
+    End Sub
+
+    Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
+        Me.Validate()
+        Me.ABTableBindingSource.EndEdit()
+        Me.ABTableTableAdapter.Update(Me.SOLROVIODataSet.ABTable)
     End Sub
 
 
