@@ -286,7 +286,8 @@ Partial Class Form1
         Me.DataGridView1.MaximumSize = New System.Drawing.Size(966, 276)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersWidth = 30
-        Me.DataGridView1.RowTemplate.Height = 15
+        'Mono's substitute for Tahoma is taller, and a 15-pixel row shows no text at all.
+        Me.DataGridView1.RowTemplate.Height = 22
         Me.DataGridView1.Size = New System.Drawing.Size(966, 273)
         Me.DataGridView1.TabIndex = 0
         '

@@ -7,3 +7,4 @@
 
 <Assembly: System.Reflection.AssemblyVersion("1.5.0.0")>
 <Assembly: System.Reflection.AssemblyFileVersion("1.5.0.0")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("LongShortSignal.Tests")>
