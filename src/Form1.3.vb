@@ -502,13 +502,13 @@ Partial Public Class Form1
         If System.IO.File.Exists(FilePathName) = True Then
             System.IO.File.Delete(FilePathName)
         End If
-        FilePathName = "NTdelayed.csv"
+        FilePathName = "C:\dbLongShortSignal\Temp_csv\NTdelayed.csv"
         If System.IO.File.Exists(FilePathName) = True Then
             System.IO.File.Delete(FilePathName)
         End If
 
 
-        FilePathName = "JDSUdelayed.csv"
+        FilePathName = "C:\dbLongShortSignal\Temp_csv\JDSUdelayed.csv"
         If System.IO.File.Exists(FilePathName) = True Then
             System.IO.File.Delete(FilePathName)
         End If
