@@ -301,6 +301,75 @@ Partial Public Class Form1
         DateTimePicker4.Value = DateSaver
     End Sub
 
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
+        TweakJDSUPrice(0.01, sender, e)
+    End Sub
+
+    Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
+        TweakJDSUPrice(-0.01, sender, e)
+    End Sub
+
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+        TweakJDSUPrice(0.1, sender, e)
+    End Sub
+
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
+        TweakJDSUPrice(-0.1, sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The JDSU twin of Button19 .. Button22: moves both JDSU prices of the last row by delta, leaves
+    ''' NT as it is, and re-enters the row through Button4 with that row's date.
+    ''' </summary>
+    Private Sub TweakJDSUPrice(ByVal delta As Double, ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim j As Integer = ABTableBindingSource.Count() - 1
+        Dim DateSaver As DateTime = DateTimePicker4.Value
+        DateTimePicker4.Value = CDate(DataGridView1.Item("Date1DataGridViewTextBoxColumn", j).Value).Date
+
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j).Value += delta
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j).Value += delta
+
+        TextBox2.Text = Str(DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j).Value)
+        TextBox3.Text = Str(DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j).Value)
+        TextBox33.Text = Str(DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j).Value)
+        TextBox32.Text = Str(DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j).Value)
+
+        Button4_Click(sender, e)
+        DateTimePicker4.Value = DateSaver
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+        DataGridView1.CancelEdit()
+        ABTableBindingSource.CancelEdit()
+    End Sub
+
+    ''' <summary>
+    ''' The registration details: name, comment, approximate purchase date and computer ID.
+    ''' </summary>
+    Private Function RegistrationInfo() As String
+        Return "Name: " & TextBox40.Text & vbCrLf & "Comment: " & TextBox41.Text & vbCrLf & _
+            "Approximate purchase date: " & DateTimePicker2.Value.ToShortDateString() & vbCrLf & "Computer ID: " & TextBox13.Text
+    End Function
+
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+        Clipboard.Clear()
+        Clipboard.SetText(RegistrationInfo())
+    End Sub
+
+    Private Sub Button17Email_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17Email.Click
+        System.Diagnostics.Process.Start("mailto:support@mail.example?subject=" & Uri.EscapeDataString("Long Short Signal registration") & _
+            "&body=" & Uri.EscapeDataString(RegistrationInfo()))
+    End Sub
+
+    Private Sub ButtonCopyright_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCopyright.Click
+        MessageBox.Show(My.Application.Info.Copyright, "Copyright / Use")
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        ' The label shows the address with a space after "http://"; the browser is given it without.
+        System.Diagnostics.Process.Start(Replace(LinkLabel1.Text, " ", ""))
+    End Sub
+
     Private Sub BindingNavigator1_RefreshItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigator1.RefreshItems
     End Sub
 
