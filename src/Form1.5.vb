@@ -357,8 +357,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button17Email_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17Email.Click
-        System.Diagnostics.Process.Start("mailto:support@mail.example?subject=" & Uri.EscapeDataString("Long Short Signal registration") & _
+        OpenAddress("mailto:support@mail.example?subject=" & Uri.EscapeDataString("Long Short Signal registration") & _
             "&body=" & Uri.EscapeDataString(RegistrationInfo()))
+    End Sub
+
+    ''' <summary>
+    ''' Opens a mailto: or web address with the desktop's program for it. Mono's shell-execute gives up
+    ''' before it reaches its own xdg-open fallback, so under Mono the address goes to xdg-open directly.
+    ''' </summary>
+    Private Sub OpenAddress(ByVal address As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then
+            System.Diagnostics.Process.Start(address)
+        Else
+            System.Diagnostics.Process.Start("xdg-open", Chr(34) & address & Chr(34))
+        End If
     End Sub
 
     Private Sub ButtonCopyright_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCopyright.Click
@@ -367,7 +379,7 @@ Partial Public Class Form1
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The label shows the address with a space after "http://"; the browser is given it without.
-        System.Diagnostics.Process.Start(Replace(LinkLabel1.Text, " ", ""))
+        OpenAddress(Replace(LinkLabel1.Text, " ", ""))
     End Sub
 
     Private Sub BindingNavigator1_RefreshItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles BindingNavigator1.RefreshItems
