@@ -33,6 +33,30 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub BackTestClosesALongAtTheReflectedLevelAndThenLocksFiveRows()
+        Using h As New Harness()
+            h.Click("Button18_Click")
+            h.Click("Button2_Click")
+            Dim s As List(Of String) = Signals(h)
+            Dim loss As Integer = s.IndexOf("Close: Loss")
+            Dim open As Integer = s.LastIndexOf("Buy Ratio: Open", loss)
+            Assert.True(open > 0 AndAlso s.IndexOf("Sell Ratio:Open", open) > loss)
+            Dim level As Double = 2 * CDbl(h.Cell("DR", open)) - CDbl(h.Cell("FR", open))
+            Assert.True(CDbl(h.Cell("DR", loss)) <= level)
+            For i As Integer = open + 1 To loss - 1
+                Assert.Equal("Hold Positions", s(i))
+                Assert.True(CDbl(h.Cell("DR", i)) > level)
+            Next
+            For i As Integer = 1 To 5
+                Assert.Equal("Locked: " & Str(6 - i) & " Days", s(loss + i))
+                Assert.Equal(0, CDbl(h.Cell("SharesNT", loss + i)))
+                Assert.Equal(CDbl(h.Cell("Cash1", loss)), CDbl(h.Cell("Cash1", loss + i)))
+            Next
+            Assert.DoesNotContain("Locked", s(loss + 6))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ResetInitialCashSetsRowZeroAndRefusesBadInput()
         Using h As New Harness()
             h.Form.MaskedTextBox1.Text = "2500"
@@ -125,6 +149,14 @@ Public Class JobTests
             Assert.Equal(100, CDbl(h.Cell("NTAdjClose", 0)))
             Assert.Contains("Multiplier is empty", h.Messages)
             Assert.Contains("Multiplier must be a positive number", h.Messages)
+            h.Click("Button18_Click")
+            h.Form.TextBox7.Text = "2"
+            h.Form.DateTimePicker3.Value = New Date(1993, 11, 20)
+            h.Click("Button6_Click")
+            h.Form.DateTimePicker3.Value = New Date(1990, 1, 2)
+            h.Click("Button6_Click")
+            Assert.Equal(100, CDbl(h.Cell("NTAdjClose", 0)))
+            Assert.Equal({"Date not in database.", "Date outside database range."}, h.Messages.Skip(h.Messages.Count - 2).ToArray())
         End Using
     End Sub
 
