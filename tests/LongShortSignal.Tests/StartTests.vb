@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1, 2, 3 and 10: start, reload, save and the trading-expense combos.
+''' Jobs 1, 2, 3 and 10: start, reload, save and the trading-expense combos, and the settings saved at exit.
 ''' </summary>
 Public Class StartTests
 
@@ -43,6 +43,37 @@ Public Class StartTests
             Assert.Equal(1, h.Form.ComboBox2.SelectedIndex)
             Assert.Equal(4, h.Form.ComboBox5.SelectedIndex)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReportDatesAreSavedWhenTheProgramCloses()
+        Using h As New Harness()
+        End Using
+        ' The store starts with the default TO date; only the save at shutdown can change it.
+        LongShortSignal.My.Settings.ReportToDateMS = New Date(1993, 11, 17)
+        LongShortSignal.My.Settings.Save()
+        Dim reported As Boolean = False
+        Dim driver As New Timer With {.Interval = 100}
+        AddHandler driver.Tick,
+            Sub()
+                For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                    box.Close()
+                Next
+                Dim form As LongShortSignal.Form1 = Application.OpenForms.OfType(Of LongShortSignal.Form1)().FirstOrDefault()
+                If form Is Nothing OrElse Not form.Visible OrElse Application.OpenForms.Count > 1 Then Return
+                If Not reported Then
+                    form.DateTimePicker6.Value = New Date(1993, 11, 18)
+                    form.GetType().GetMethod("Button14_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+                    reported = True
+                End If
+                form.Close()
+            End Sub
+        driver.Start()
+        GetType(LongShortSignal.Form1).Assembly.GetType("LongShortSignal.My.MyApplication").GetMethod("Main", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, New Object() {New String() {}})
+        driver.Stop()
+        LongShortSignal.My.Settings.Reload()
+        Assert.True(reported)
+        Assert.Equal(New Date(1993, 11, 18), LongShortSignal.My.Settings.ReportToDateMS)
     End Sub
 
 End Class
