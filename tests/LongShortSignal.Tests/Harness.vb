@@ -32,9 +32,14 @@ Public Class Harness
     End Sub
 
     Private Sub CloseBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        CloseMessageBoxes(Messages)
+    End Sub
+
+    ''' <summary>Closes the open message boxes, adding their texts to messages.</summary>
+    Public Shared Sub CloseMessageBoxes(ByVal messages As List(Of String))
         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If box.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                messages.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
                 box.Close()
             End If
         Next
@@ -42,8 +47,13 @@ Public Class Harness
 
     ''' <summary>Runs a private handler of Form1 as a click would, past the licence check.</summary>
     Public Sub Click(ByVal handler As String)
-        Form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, New Object() {Nothing, EventArgs.Empty})
+        Press(Form, handler)
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs a private handler of the given Form1, without pumping messages after it.</summary>
+    Public Shared Sub Press(ByVal form As LongShortSignal.Form1, ByVal handler As String)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
     ''' <summary>Calls a private function or sub of Form1 by name.</summary>

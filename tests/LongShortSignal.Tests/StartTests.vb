@@ -56,14 +56,12 @@ Public Class StartTests
         Dim driver As New Timer With {.Interval = 100}
         AddHandler driver.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                    box.Close()
-                Next
+                Harness.CloseMessageBoxes(New List(Of String))
                 Dim form As LongShortSignal.Form1 = Application.OpenForms.OfType(Of LongShortSignal.Form1)().FirstOrDefault()
                 If form Is Nothing OrElse Not form.Visible OrElse Application.OpenForms.Count > 1 Then Return
                 If Not reported Then
                     form.DateTimePicker6.Value = New Date(1993, 11, 18)
-                    form.GetType().GetMethod("Button14_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Nothing, EventArgs.Empty})
+                    Harness.Press(form, "Button14_Click")
                     reported = True
                 End If
                 form.Close()
