@@ -43,6 +43,9 @@ Partial Public Class Form1
         If TextBox7.Text = "" Then
             MessageBox.Show("Multiplier is empty")
             Exit Sub
+        ElseIf Not IsNumeric(TextBox7.Text) Then
+            MessageBox.Show("Multiplier must be a positive number")
+            Exit Sub
         Else
             Multiplier = TextBox7.Text
         End If
@@ -109,6 +112,8 @@ Partial Public Class Form1
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = "10000"
             DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = "10000"
             My.Settings.ResetInitialCashStrMS = "10000"
+            DataGridView1.EndEdit()
+            DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             Exit Sub
         End If
         Try
@@ -119,6 +124,8 @@ Partial Public Class Form1
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = "10000"
             DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = "10000"
             My.Settings.ResetInitialCashStrMS = "10000"
+            DataGridView1.EndEdit()
+            DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             Exit Sub
         End Try
         If MaskedTextBox1.Text = "" Or Z < 0.01 Or Z > 1000000 Then
@@ -127,6 +134,8 @@ Partial Public Class Form1
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = "10000"
             DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = "10000"
             My.Settings.ResetInitialCashStrMS = "10000"
+            DataGridView1.EndEdit()
+            DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             Exit Sub
         End If
         Z = Double.Parse(MaskedTextBox1.Text)

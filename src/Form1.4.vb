@@ -97,7 +97,7 @@ Partial Public Class Form1
         Try
             ANTCsv = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
-            Success = False
+            Return False
         End Try
 
         AfileLines = ANTCsv.ReadToEnd()
@@ -130,10 +130,11 @@ Partial Public Class Form1
         Try
             ANTCsv = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
-            Success = False
+            Return False
         End Try
 
         AfileLines = ANTCsv.ReadToEnd()
+        ANTCsv.Close()
 
         AfileLinesSplit = Split(AfileLines, MyNewLine)
         For Amyindex = 0 To UBound(AfileLinesSplit) - 1
@@ -143,7 +144,6 @@ Partial Public Class Form1
             ArrayJDSU.Add(AJDSU(4))
             ArrayJDSUAdj.Add(AJDSU(6))
         Next Amyindex
-        ANTCsv.Close()
 
         AindexJDSUdate = UBound(AfileLinesSplit) - 1
         ' Both files must have the same number of lines, otherwise nothing is appended.
@@ -297,6 +297,7 @@ Done:
             ANTCsv = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             DownloadSuccess_NT = False
+            Exit Sub
         End Try
 
         AfileLines = ANTCsv.ReadToEnd()
@@ -316,6 +317,7 @@ Done:
             ANTCsv = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             DownloadSuccess_JDSU = False
+            Exit Sub
         End Try
 
         AfileLines = ANTCsv.ReadToEnd()
@@ -358,7 +360,7 @@ Done:
         TempDate = Len(NewDateStr)
         NewDateStr = Mid(NewDateStr, 1, TempDate - 1)
 
-        NewPriceDate = NewDateStr
+        NewPriceDate = Date.ParseExact(NewDateStr, "M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
         ' Do NOT use time values.
         NewPriceDate = NewPriceDate.Date
         HoldFunctionalDate = DateTimePicker4.Value
@@ -702,11 +704,11 @@ Done:
         Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
 
         'Simulate user entry. 1/3
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_NTClose
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_NTAdjClose
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTClose
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTAdjClose
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_JDSUClose
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Today_JDSUAdjClose
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSU
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUAdjClose
 
         'Simulate user entry. 2/3
         TextBox2.Text = Today_NTClose

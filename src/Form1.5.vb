@@ -104,18 +104,18 @@ Partial Public Class Form1
         n1n = n1n + delta
 
         ' Str always writes a period as the decimal separator and a leading space for non-negative
-        ' numbers, so Str(12.34) gives " 12.34". The JDSU values are written back unchanged apart
-        ' from this reformatting.
+        ' numbers, so Str(12.34) gives " 12.34", which Button4_Click reads back with Val. The grid
+        ' cells take the numbers themselves, the JDSU values unchanged.
         n1s = Str(n1)
         n1ns = Str(n1n)
         n4sString = Str(n4)
         n4nsString = Str(n4n)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
 
         TextBox2.Text = n1s
         TextBox3.Text = n4sString
@@ -199,11 +199,11 @@ Partial Public Class Form1
         n4sString = Str(n4)
         n4nsString = Str(n4n)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
 
         TextBox2.Text = n1s
         TextBox3.Text = n4sString
@@ -286,11 +286,11 @@ Partial Public Class Form1
         n4sString = Str(n4)
         n4nsString = Str(n4n)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1s
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1ns
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4sString
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4nsString
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
 
         TextBox2.Text = n1s
         TextBox3.Text = n4sString
@@ -486,7 +486,7 @@ Partial Public Class Form1
 
         guess = startguess
         ' After the last pass, row 0 and row x hold the results of the guess + delta run, not of
-        ' the updated guess.
+        ' the updated guess, which is returned.
         For n = 1 To iterations
             ' Row 0 is reset to all cash and no shares before every run, so the two runs differ
             ' only in starting cash.
@@ -520,6 +520,7 @@ Partial Public Class Form1
             guess = fofguess
         Next
 
+        Newton = guess
     End Function
     ''' <summary>
     ''' Nudges row 0 cash in 0.01 steps, at most ten of them, so cash ends within 0.10 of its
@@ -552,10 +553,10 @@ Partial Public Class Form1
         valGuess1 = Guess1
         diff1 = valGuess1 - RequestValue
 
-        ' This compares signed differences, so a step is kept only if it lowers the value at row
-        ' x. Otherwise the previous cash is restored and Button2_Click reruns, so the grid matches
-        ' the restored cash.
-        If diff1 >= diff Then
+        ' A step is kept only if it brings the value at row x closer to RequestValue. Otherwise
+        ' the previous cash is restored and Button2_Click reruns, so the grid matches the
+        ' restored cash.
+        If Math.Abs(diff1) >= Math.Abs(diff) Then
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Cash
             Call Button2_Click(Nothing, Nothing)
             Exit Sub
@@ -577,7 +578,7 @@ Partial Public Class Form1
             valGuess1 = Guess1
             diff1 = valGuess1 - RequestValue
 
-            If diff1 >= diff Then
+            If Math.Abs(diff1) >= Math.Abs(diff) Then
                 DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Cash
                 DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = Cash
 

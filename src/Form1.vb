@@ -334,11 +334,15 @@ Partial Public Class Form1
     NagOnBackTest = False
     My.Settings.Save()
     Exit Sub
-' Resets row 0 cash to 10000, the seed every other row is built from, and gives editing back to
-' the user.
+' When row 0 cash, the seed every other row is built from, is empty or zero, it is reset to
+' 10000; any other error is shown as it is. Either way editing goes back to the user.
 ErrorHandler:
-    MessageBox.Show("Cash must have a non-zero value.")
-    Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = 10000.0
+    If IsDBNull(Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value) OrElse Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = 0 Then
+        MessageBox.Show("Cash must have a non-zero value.")
+        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = 10000.0
+    Else
+        MessageBox.Show(Err.Description)
+    End If
     Me.DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
     On Error GoTo 0
 

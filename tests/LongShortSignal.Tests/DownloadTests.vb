@@ -44,6 +44,18 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
+    Public Sub DelayedQuoteReadsItsMonthFirstDateUnderADayFirstCulture()
+        Harness.InCulture("en-GB",
+            Sub()
+                Using h As New Harness()
+                    h.Click("Button13_Click")
+                    Assert.Equal(3, h.Rows)
+                    Assert.Equal(New Date(1994, 11, 17), CDate(h.Cell("Date1", 2)))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WithTheServerDownBothSayTheyCannotReachIt()
         QuoteServerProcess.Stop()
         Using h As New Harness()
@@ -66,6 +78,12 @@ Public Class DownloadTests
             Assert.Equal(3, h.Rows)
             IO.File.WriteAllText("C:\dbLongShortSignal\Temp_csv\NT.csv", header & "1993-11-22,1,1,1,51,1,51" & vbLf)
             IO.File.WriteAllText("C:\dbLongShortSignal\Temp_csv\JDSU.csv", header & "1993-11-23,1,1,1,26,1,26" & vbLf & "1993-11-22,1,1,1,26,1,26" & vbLf)
+            Assert.False(CBool(h.CallPrivate("UpdateDatabaseFromFiles")))
+            Assert.Equal(3, h.Rows)
+            ' A file that cannot be opened gives False as well.
+            IO.File.Delete("C:\dbLongShortSignal\Temp_csv\JDSU.csv")
+            Assert.False(CBool(h.CallPrivate("UpdateDatabaseFromFiles")))
+            IO.File.Delete("C:\dbLongShortSignal\Temp_csv\NT.csv")
             Assert.False(CBool(h.CallPrivate("UpdateDatabaseFromFiles")))
             Assert.Equal(3, h.Rows)
         End Using

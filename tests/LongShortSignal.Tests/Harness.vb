@@ -56,6 +56,17 @@ Public Class Harness
         form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs body with the thread's culture set to name, then puts the earlier one back.</summary>
+    Public Shared Sub InCulture(ByVal name As String, ByVal body As Action)
+        Dim earlier As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            body()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = earlier
+        End Try
+    End Sub
+
     ''' <summary>Calls a private function or sub of Form1 by name.</summary>
     Public Function CallPrivate(ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return Form.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, args)

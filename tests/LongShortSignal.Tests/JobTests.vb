@@ -57,6 +57,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub BackTestErrorResetsTheSeedCashOnlyWhenItIsEmpty()
+        Using h As New Harness()
+            h.Click("Button18_Click")
+            h.Cell("Cash1", 0) = 2500.0
+            h.Cell("DR", 5) = DBNull.Value
+            h.Click("Button2_Click")
+            Assert.Equal(2500, CDbl(h.Cell("Cash1", 0)))
+            Assert.DoesNotContain("Cash must have a non-zero value.", h.Messages)
+            Assert.Contains(h.Messages, Function(m) m.Contains("DBNull"))
+            h.Cell("Cash1", 0) = DBNull.Value
+            h.Click("Button2_Click")
+            Assert.Equal(10000, CDbl(h.Cell("Cash1", 0)))
+            Assert.Contains("Cash must have a non-zero value.", h.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ResetInitialCashSetsRowZeroAndRefusesBadInput()
         Using h As New Harness()
             h.Form.MaskedTextBox1.Text = "2500"
@@ -69,6 +86,7 @@ Public Class JobTests
                 h.Click("Button12_Click")
                 Assert.Equal(10000, CDbl(h.Cell("Cash1", 0)))
                 Assert.Equal("10000.00", h.Form.MaskedTextBox1.Text)
+                Assert.Equal(DataGridViewEditMode.EditOnKeystrokeOrF2, h.Form.DataGridView1.EditMode)
             Next
             Assert.Equal(3, h.Messages.Where(Function(m) m.StartsWith("Initial cash must be between 0.01")).Count())
         End Using
@@ -82,6 +100,25 @@ Public Class JobTests
             h.Click("Button3_Click")
             Assert.Equal(20000, CDbl(h.Cell("Cash1", 0)), 6)
             Assert.Equal("20000", LongShortSignal.My.Settings.ValueToSynchronizeBackTestStrMS)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewtonReturnsTheStartingCashAndRefineStepsUpTowardTheTarget()
+        Using h As New Harness()
+            h.Click("Button18_Click")
+            Dim x As Integer = h.Rows - 1
+            Dim cash As Double = CDbl(h.CallPrivate("Newton", x, 15000.0, 6))
+            h.Cell("Cash1", 0) = cash
+            h.Cell("Value1", 0) = cash
+            h.Click("Button2_Click")
+            Assert.Equal(15000, CDbl(h.Cell("Value1", x)), 2)
+            ' The value at row x lies below the target, so each step raises the cash by a cent.
+            Dim target As Double = CDbl(h.Cell("Value1", x)) + 0.05
+            Dim before As Double = CDbl(h.Cell("Cash1", 0))
+            h.CallPrivate("Refine", x, target)
+            Assert.InRange(CDbl(h.Cell("Cash1", 0)), before + 0.005, before + 0.1)
+            Assert.True(Math.Abs(CDbl(h.Cell("Value1", x)) - target) < 0.05)
         End Using
     End Sub
 
@@ -102,6 +139,21 @@ Public Class JobTests
             Assert.Equal(25.1, CDbl(h.Cell("JDSUClose", 1)), 9)
             Assert.Equal(50.51, CDbl(h.Stored("SELECT NTAdjClose FROM ABTable WHERE ID1 = 2")), 9)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TweakNtUnderADecimalCommaCultureMovesThePricesByTheStep()
+        Harness.InCulture("fr-FR",
+            Sub()
+                Using h As New Harness()
+                    For Each handler As String In {"Button19_Click", "Button21_Click", "Button21_Click", "Button22_Click", "Button20_Click"}
+                        h.Click(handler)
+                    Next
+                    Assert.Equal(50.6, CDbl(h.Cell("NTAdjClose", 1)), 9)
+                    Assert.Equal(25.1, CDbl(h.Cell("JDSUClose", 1)), 9)
+                    Assert.Equal(50.6, CDbl(h.Stored("SELECT NTClose FROM ABTable WHERE ID1 = 2")), 9)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
@@ -146,9 +198,11 @@ Public Class JobTests
             h.Click("Button6_Click")
             h.Form.TextBox7.Text = "-1"
             h.Click("Button6_Click")
+            h.Form.TextBox7.Text = "abc"
+            h.Click("Button6_Click")
             Assert.Equal(100, CDbl(h.Cell("NTAdjClose", 0)))
             Assert.Contains("Multiplier is empty", h.Messages)
-            Assert.Contains("Multiplier must be a positive number", h.Messages)
+            Assert.Equal(2, h.Messages.Where(Function(m) m = "Multiplier must be a positive number").Count())
             h.Click("Button18_Click")
             h.Form.TextBox7.Text = "2"
             h.Form.DateTimePicker3.Value = New Date(1993, 11, 20)
