@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 19 and 20: the registration e-mail and the web link reach the desktop's opener (the
-''' stand-in stubs/DesktopOpener, first on PATH) with the right address.
+''' The registration e-mail and the web link reach the desktop's opener (the stand-in
+''' stubs/DesktopOpener, first on PATH) with the right address.
 ''' </summary>
 Public Class DesktopOpenerTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 11 and 12: Catch-Up and Delayed Quote against the stand-in quote server.
+''' Catch-Up and Delayed Quote against the stand-in quote server.
 ''' </summary>
 Public Class DownloadTests
     Implements IClassFixture(Of QuoteServerProcess)

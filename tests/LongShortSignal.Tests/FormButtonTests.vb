@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 4, 15, 19 and 20: cancel a row edit, tweak JDSU, registration and the about controls.
+''' Cancel a row edit, tweak JDSU, registration and the about controls.
 ''' </summary>
 Public Class FormButtonTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1, 2, 3 and 10: start, reload, save and the trading-expense combos, and the settings saved at exit.
+''' Start, reload, save and the trading-expense combos, and the settings saved at exit.
 ''' </summary>
 Public Class StartTests
 

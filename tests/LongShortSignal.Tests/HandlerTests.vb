@@ -1,7 +1,8 @@
 ''' <summary>
-''' Jobs 7, 8, 9, 13, 14, 16, 17 and 18 through Form1's own handlers, behind the licence check.
+''' Back test, reset cash, synchronise, shares, NT tweak, report, split tools and licence through
+''' Form1's own handlers, behind the licence check.
 ''' </summary>
-Public Class JobTests
+Public Class HandlerTests
     Implements IClassFixture(Of QuoteServerProcess)
 
     Public Sub New(ByVal server As QuoteServerProcess)
