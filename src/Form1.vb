@@ -12,32 +12,29 @@ Partial Public Class Form1
         ' Stops user edits while the loop rewrites cells. Only the error path switches keystroke
         ' editing back on.
         Me.DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
-        Dim CashLong As Object
-        Dim CashShort As Object
+        Dim Cash As Object
+        Dim CashYesterday As Object
         Dim DaysLocked As Object
         Dim Expense As Object
-        Dim FRTC As Double = GlobalFRTC
-        Dim Position As Integer
+        Dim FirstRowNumber As Integer
         Dim SharesDSU As Object
         Dim SharesNT As Object
         Dim ThresholdPercent As Double = GlobalThreshold
-        Dim EndDate As Integer = Me.ABTableBindingSource.Count - 1
+        Dim LastRow As Integer = Me.ABTableBindingSource.Count - 1
         Dim ThresholdPercentLong As Object
         Dim ThresholdPercentShort As Object = ThresholdPercent
-        Dim YearlyFR As Object
+        Dim FR As Object
         ' Number of days trading stays locked after a loss is closed.
         Dim DaysLockedValue As Object = 5
-    Dim TA As Object
-    Dim VeryHighToCloseShortForVeryLateLoss As Object
-    Dim VeryLowToCloseLongForVeryLateLoss As Object
-    Dim T As Object
-    Dim J As Object
-    ' J is the row count, so the loop ends with A - 1 on the last row.
-    J = EndDate + 1
+    Dim State As Object
+    Dim Hi As Object
+    Dim RowCount As Object
+    ' The loop ends with A - 1 on the last row.
+    RowCount = LastRow + 1
     DaysLocked = 0
     SharesDSU = 0
     SharesNT = 0
-    Position = 2
+    FirstRowNumber = 2
     ' Exit thresholds are cleared so levels from an earlier run are not reused. A fresh open in
     ' this run sets them.
     NeutralToCloseShortForGain = 0
@@ -45,81 +42,73 @@ Partial Public Class Form1
     NeutralToCloseLongForGain = 0
     VeryLowToCloseLongForLoss = 0
     Dim A As Integer
-    Dim C As Object
-    Dim D As Object
-    Dim E As Object
-    Dim F As Object
-    Dim H As Object
-    Dim L As Object
-    Dim O As Object
-    Dim P As Object
-    Dim S As Object
-    Dim U As Object
-    Dim V As Object
-    Dim W As Object
-    Dim X As Object
-    Dim Z As Object
+    Dim JDSUPrice As Object
+    Dim NTPrice As Object
+    Dim SharesDSUYesterday As Object
+    Dim SharesNTYesterday As Object
+    Dim Value As Object
+    Dim ValueYesterday As Object
+    Dim Ratio As Object
+    Dim Lo As Object
+    Dim Signal As Object
+    Dim Action As Object
     ' For each A, row A - 1 is today and row A - 2 is yesterday. Yesterday's shares, cash and
     ' value drive today's decision.
-    For A = 2 To J
-        C = Me.DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", A - 1).Value
-        D = Me.DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", A - 2).Value
-        E = Me.DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", A - 1).Value
-        F = Me.DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", A - 2).Value
+    For A = 2 To RowCount
+        JDSUPrice = Me.DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", A - 1).Value
+        NTPrice = Me.DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", A - 1).Value
         SharesDSU = Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value
-        H = Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 2).Value
+        SharesDSUYesterday = Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 2).Value
         SharesNT = Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value
-        L = Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 2).Value
-        CashLong = Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value
-        CashShort = Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 2).Value
-        O = Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value
-        P = Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 2).Value
-        W = Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value
-        X = Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 2).Value
-        S = Me.DataGridView1.Item("DRDataGridViewTextBoxColumn", A - 1).Value
-        V = Me.DataGridView1.Item("DRDataGridViewTextBoxColumn", A - 2).Value
-        U = Me.DataGridView1.Item("LoDataGridViewTextBoxColumn", A - 1).Value
-        YearlyFR = Me.DataGridView1.Item("FRDataGridViewTextBoxColumn", A - 1).Value
-        T = Me.DataGridView1.Item("HiDataGridViewTextBoxColumn", A - 1).Value
-        ThresholdPercentLong = (ThresholdPercentShort / 100) * YearlyFR
-        If A < Position Then
+        SharesNTYesterday = Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 2).Value
+        Cash = Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value
+        CashYesterday = Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 2).Value
+        Value = Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value
+        ValueYesterday = Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 2).Value
+        Signal = Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value
+        Ratio = Me.DataGridView1.Item("DRDataGridViewTextBoxColumn", A - 1).Value
+        Lo = Me.DataGridView1.Item("LoDataGridViewTextBoxColumn", A - 1).Value
+        FR = Me.DataGridView1.Item("FRDataGridViewTextBoxColumn", A - 1).Value
+        Hi = Me.DataGridView1.Item("HiDataGridViewTextBoxColumn", A - 1).Value
+        ThresholdPercentLong = (ThresholdPercentShort / 100) * FR
+        If A < FirstRowNumber Then
             DaysLocked = 1
         End If
         ' While yesterday's value is 10 or less, the lock is reset to 5 every day, so no trades
         ' are opened or closed.
-        If P <= 10.0 Then
-            DaysLocked = 5
+        If ValueYesterday <= 10.0 Then
+            DaysLocked = DaysLockedValue
         End If
-        ' TA picks the branch: 1 locked, 2 flat, 3 long the first stock, 4 short the first stock.
-        ' The sign of yesterday's first-stock shares (H) sets the last three.
+        ' State picks the branch: 1 locked, 2 flat, 3 long the first stock, 4 short the first
+        ' stock. The sign of yesterday's first-stock shares sets the last three.
         If DaysLocked > 0 Then
-            TA = 1
+            State = 1
         End If
-        If (H = 0 And DaysLocked = 0) = True Then
-            TA = 2
+        If (SharesDSUYesterday = 0 And DaysLocked = 0) = True Then
+            State = 2
         End If
-        If (H > 0 And DaysLocked = 0) = True Then
-            TA = 3
+        If (SharesDSUYesterday > 0 And DaysLocked = 0) = True Then
+            State = 3
         End If
-        If (H < 0 And DaysLocked = 0) = True Then
-            TA = 4
+        If (SharesDSUYesterday < 0 And DaysLocked = 0) = True Then
+            State = 4
         End If
-        Select Case TA
+        Select Case State
             ' Locked: carry yesterday's shares and cash forward and revalue them at today's
             ' prices.
             Case 1
-                SharesDSU = H
+                SharesDSU = SharesDSUYesterday
                 Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
-                SharesNT = L
+                SharesNT = SharesNTYesterday
                 Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                CashLong = CashShort
-                Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                O = CashLong + (SharesDSU * C) + (SharesNT * E)
-                Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
+                Cash = CashYesterday
+                Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                Value = Cash + (SharesDSU * JDSUPrice) + (SharesNT * NTPrice)
+                Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
                 ' Str puts a leading space before positive numbers, so the text reads "Locked:  5
                 ' Days".
-                W = "Locked: " & Str(DaysLocked) & " Days"
-                Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = W
+                Signal = "Locked: " & Str(DaysLocked) & " Days"
+                Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = Signal
                 Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.White
                 Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Black
                 ' The count shown is taken before this decrement, so a lock of 5 covers five rows,
@@ -129,21 +118,21 @@ Partial Public Class Form1
             Case 2
                 ' The checks run in order and the last match wins. If the Lo band is at or above
                 ' the Hi band, the Hi check overrides the Lo check.
-                If (S > U) And S < T Then
-                    Z = 1
+                If (Ratio > Lo) And Ratio < Hi Then
+                    Action = 1
                 End If
-                If S <= U Then
-                    Z = 2
+                If Ratio <= Lo Then
+                    Action = 2
                 End If
-                If S >= T Then
-                    Z = 3
+                If Ratio >= Hi Then
+                    Action = 3
                 End If
-                Select Case Z
+                Select Case Action
                     Case 1
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = 0
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = 0
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashShort
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = P
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashYesterday
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = ValueYesterday
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = "100% Cash"
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Black
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Honeydew
@@ -153,86 +142,84 @@ Partial Public Class Form1
                     ' give 249.75 and -999 shares. The value is 9990, because the two legs cancel
                     ' at entry.
                     Case 2
-                        Expense = TradingExpense(A, 1, CashShort)
-                        SharesDSU = ((0.5 * (CashShort - Expense)) / C)
+                        Expense = TradingExpense(A, 1, CashYesterday)
+                        SharesDSU = ((0.5 * (CashYesterday - Expense)) / JDSUPrice)
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
-                        SharesNT = ((-0.5 * (CashShort - Expense)) / E)
+                        SharesNT = ((-0.5 * (CashYesterday - Expense)) / NTPrice)
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        CashLong = CashShort - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong + (SharesDSU * C) + (SharesNT * E)
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
-                        W = "Buy Ratio: Open"
-                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = W
+                        Cash = CashYesterday - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash + (SharesDSU * JDSUPrice) + (SharesNT * NTPrice)
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
+                        Signal = "Buy Ratio: Open"
+                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = Signal
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Red
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.LightCyan
                         ' The gain exit is FR. The loss exit is the entry ratio reflected about
                         ' FR: entry 0.90 with FR 1.00 gives 0.80.
-                        VeryLowToCloseLongForVeryLateLoss = U
-                        NeutralToCloseLongForGain = CDbl(YearlyFR)
-                        VeryLowToCloseLongForLoss = CDbl(((2 * S) - YearlyFR))
+                        NeutralToCloseLongForGain = CDbl(FR)
+                        VeryLowToCloseLongForLoss = CDbl(((2 * Ratio) - FR))
 
                     ' Ratio at or above Hi: the mirror trade, short the first stock and long the
                     ' second, with equal halves.
                     Case 3
-                        Expense = TradingExpense(A, 2, CashShort)
-                        SharesDSU = ((-0.5 * (CashShort - Expense)) / C)
+                        Expense = TradingExpense(A, 2, CashYesterday)
+                        SharesDSU = ((-0.5 * (CashYesterday - Expense)) / JDSUPrice)
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
-                        SharesNT = ((0.5 * (CashShort - Expense)) / E)
+                        SharesNT = ((0.5 * (CashYesterday - Expense)) / NTPrice)
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        CashLong = CashShort - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong + (SharesDSU * C) + (SharesNT * E)
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
-                        W = "Sell Ratio:Open"
-                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = W
+                        Cash = CashYesterday - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash + (SharesDSU * JDSUPrice) + (SharesNT * NTPrice)
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
+                        Signal = "Sell Ratio:Open"
+                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = Signal
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Red
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Beige
-                        VeryHighToCloseShortForVeryLateLoss = T
-                        NeutralToCloseShortForGain = CDbl(YearlyFR)
+                        NeutralToCloseShortForGain = CDbl(FR)
                         ' Example: entry 1.10 with FR 1.00 gives a gain exit at or below 1.00 and
                         ' a loss exit at or above 1.20.
-                        VeryHighToCloseShortForLoss = CDbl(((2 * S) - YearlyFR))
+                        VeryHighToCloseShortForLoss = CDbl(((2 * Ratio) - FR))
                 End Select
 
             ' Long the ratio: hold between the thresholds and close at either one. If both
             ' thresholds match, the loss check runs last and wins.
             Case 3
-                If (S > VeryLowToCloseLongForLoss) And S < NeutralToCloseLongForGain Then
-                    Z = 1
+                If (Ratio > VeryLowToCloseLongForLoss) And Ratio < NeutralToCloseLongForGain Then
+                    Action = 1
                 End If
-                If S >= NeutralToCloseLongForGain Then
-                    Z = 2
+                If Ratio >= NeutralToCloseLongForGain Then
+                    Action = 2
                 End If
-                If S <= VeryLowToCloseLongForLoss Then
-                    Z = 3
+                If Ratio <= VeryLowToCloseLongForLoss Then
+                    Action = 3
                 End If
-                Select Case Z
+                Select Case Action
                     Case 1
-                        SharesDSU = H
+                        SharesDSU = SharesDSUYesterday
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
-                        SharesNT = L
+                        SharesNT = SharesNTYesterday
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashShort
-                        O = CashShort + (SharesDSU * C) + (SharesNT * E)
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
-                        W = "Hold Positions"
-                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = W
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashYesterday
+                        Value = CashYesterday + (SharesDSU * JDSUPrice) + (SharesNT * NTPrice)
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
+                        Signal = "Hold Positions"
+                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = Signal
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Black
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.LightCyan
 
                     Case 2
-                        Expense = TradingExpense(A, 3, CashShort)
+                        Expense = TradingExpense(A, 3, CashYesterday)
                         SharesDSU = 0
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
                         SharesNT = 0
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
                         ' Closing sells yesterday's holdings at today's prices. With the short leg
-                        ' negative, L * E pays to buy it back.
-                        CashLong = CashShort + (H * C) + (L * E) - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
+                        ' negative, SharesNTYesterday * NTPrice pays to buy it back.
+                        Cash = CashYesterday + (SharesDSUYesterday * JDSUPrice) + (SharesNTYesterday * NTPrice) - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = "Close: Profit"
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Black
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.LightGreen
@@ -241,15 +228,15 @@ Partial Public Class Form1
                         DaysLocked = 0
 
                     Case 3
-                        Expense = TradingExpense(A, 4, CashShort)
+                        Expense = TradingExpense(A, 4, CashYesterday)
                         SharesDSU = 0
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
                         SharesNT = 0
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        CashLong = CashShort + (H * C) + (L * E) - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
+                        Cash = CashYesterday + (SharesDSUYesterday * JDSUPrice) + (SharesNTYesterday * NTPrice) - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = "Close: Loss"
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Red
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Yellow
@@ -260,54 +247,54 @@ Partial Public Class Form1
             ' Short the ratio: the thresholds are reversed, with gain at or below FR and loss at
             ' or above the reflected level.
             Case 4
-                If (S > NeutralToCloseShortForGain) And S < VeryHighToCloseShortForLoss Then
-                    Z = 1
+                If (Ratio > NeutralToCloseShortForGain) And Ratio < VeryHighToCloseShortForLoss Then
+                    Action = 1
                 End If
-                If S <= NeutralToCloseShortForGain Then
-                    Z = 2
+                If Ratio <= NeutralToCloseShortForGain Then
+                    Action = 2
                 End If
-                If S >= VeryHighToCloseShortForLoss Then
-                    Z = 3
+                If Ratio >= VeryHighToCloseShortForLoss Then
+                    Action = 3
                 End If
-                Select Case Z
+                Select Case Action
                     Case 1
-                        SharesDSU = H
+                        SharesDSU = SharesDSUYesterday
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
-                        SharesNT = L
+                        SharesNT = SharesNTYesterday
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashShort
-                        O = CashShort + (SharesDSU * C) + (SharesNT * E)
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
-                        W = "Hold Positions"
-                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = W
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashYesterday
+                        Value = CashYesterday + (SharesDSU * JDSUPrice) + (SharesNT * NTPrice)
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
+                        Signal = "Hold Positions"
+                        Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = Signal
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Black
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Beige
 
                     Case 2
-                        Expense = TradingExpense(A, 5, CashShort)
+                        Expense = TradingExpense(A, 5, CashYesterday)
                         SharesDSU = 0
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
                         SharesNT = 0
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        CashLong = CashShort + (H * C) + (L * E) - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
+                        Cash = CashYesterday + (SharesDSUYesterday * JDSUPrice) + (SharesNTYesterday * NTPrice) - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = "Close: Profit"
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Black
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.LightGreen
                         DaysLocked = 0
 
                     Case 3
-                        Expense = TradingExpense(A, 6, CashShort)
+                        Expense = TradingExpense(A, 6, CashYesterday)
                         SharesDSU = 0
                         Me.DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", A - 1).Value = SharesDSU
                         SharesNT = 0
                         Me.DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", A - 1).Value = SharesNT
-                        CashLong = CashShort + (H * C) + (L * E) - Expense
-                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = CashLong
-                        O = CashLong
-                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = O
+                        Cash = CashYesterday + (SharesDSUYesterday * JDSUPrice) + (SharesNTYesterday * NTPrice) - Expense
+                        Me.DataGridView1.Item("Cash1DataGridViewTextBoxColumn", A - 1).Value = Cash
+                        Value = Cash
+                        Me.DataGridView1.Item("Value1DataGridViewTextBoxColumn", A - 1).Value = Value
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Value = "Close: Loss"
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.ForeColor = Color.Red
                         Me.DataGridView1.Item("Signal1DataGridViewTextBoxColumn", A - 1).Style.BackColor = Color.Yellow
