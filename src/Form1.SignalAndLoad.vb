@@ -51,62 +51,45 @@ Partial Public Class Form1
         ' below zero when LastNavigatorRow is too small for the chosen offset.
         On Error GoTo ErrorHandler
 
-        Dim apDRTC As Double = GlobalFRTC
+        Dim apFRTC As Double = GlobalFRTC
         Dim apThreshold As Double = GlobalThreshold
 
-        Dim apCnt As Integer = ABTableBindingSource.Count - 1
-
-        Dim apSig As Object
-        Dim apJDlastAdjCloseCorrect As Object
-        Dim apNTlastAdjCloseCorrect As Object
         Dim apQtyJDlast As Object
         Dim apQtyNTlast As Object
         Dim apCashlast As Object
 
-        Dim apFR4 As Integer
-        Dim apFR3 As Object
-        Dim apFR2 As Object
+        Dim apCase As Object
+        Dim apFRlast As Object
         Dim apFR1 As Object
 
-        Dim apDRlast As Object
-        Dim apMidP2 As Object
-        Dim apLoP2 As Object
-        Dim apHiP2 As Object
-        Dim apLoP3 As Object
-        Dim apHiP3 As Object
-        Dim apLoThreshold As Object
-        Dim apHiThreshold As Object
+        Dim apRatio As Object
+        Dim apLoBand As Object
+        Dim apHiBand As Object
 
         Dim apJDQty As Object
         Dim apNTQty As Object
         Dim apCash1 As Object
 
-        Dim apVal1 As Object
+        Dim apVallast As Object
         Dim apVal2 As Object
         Dim apJDPrc1 As Object
         Dim apNTPrc1 As Object
 
-        Dim apTrd As Object
         Dim apExp As Object
 
-        Dim apSig3 As Object
-        Dim apSig1 As Object
+        Dim apDaysLockedValue As Object
 
-        Dim apTmp As Object
+        Dim apAction As Object
 
         Dim apString1 As Object
 
-        apSig = apThreshold
-
-        apSig1 = 5
-        apSig3 = apCnt + 1
+        apDaysLockedValue = 5
 
         apJDQty = 0
         apNTQty = 0
 
-        apFR4 = 2
-        apFR2 = 0
-        apFR3 = 0
+        apFRlast = 0
+        apCase = 0
 
         apJDPrc1 = apJDSUAdjClose
         apNTPrc1 = apNTAdjClose
@@ -115,84 +98,70 @@ Partial Public Class Form1
         ' two rows above. Any other value reads no prior row.
         If AppendOrReplace = 1 Then
 
-            apFR3 = 1
+            apCase = 1
 
         End If
 
         If AppendOrReplace = 2 Then
 
-            apFR3 = 2
+            apCase = 2
 
         End If
 
-        Dim apString As Object = "x"
-
-        Select Case apFR3
+        Select Case apCase
 
             Case 1
-
-                apJDlastAdjCloseCorrect = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
-                apNTlastAdjCloseCorrect = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
 
                 apQtyJDlast = DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
                 apQtyNTlast = DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
 
                 apCashlast = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
-                apVal1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
-                apString = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
-                apDRlast = DataGridView1.Item("DRDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
-                apFR2 = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apVallast = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
+                apFRlast = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 1).Value
 
             Case 2
-
-                apJDlastAdjCloseCorrect = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
-                apNTlastAdjCloseCorrect = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
 
                 apQtyJDlast = DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
                 apQtyNTlast = DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
 
                 apCashlast = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
-                apVal1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
-                apString = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
-                apDRlast = DataGridView1.Item("DRDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
-                apFR2 = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apVallast = DataGridView1.Item("Value1DataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
+                apFRlast = DataGridView1.Item("FRDataGridViewTextBoxColumn", LastNavigatorRow - 2).Value
 
         End Select
 
 
 
         ' Today's ratio is JDSU over NT. Every band and exit test below compares this one value.
-        apMidP2 = apJDSUAdjClose / apNTAdjClose
+        apRatio = apJDSUAdjClose / apNTAdjClose
 
         ' This is exponential smoothing, where the FR cell of the prior row is the base. Example:
         ' prior FR 2.0, weight 0.1, ratio 2.5 gives 2.0 + 0.1 * 0.5 = 2.05.
-        apFR1 = apFR2 + (apDRTC * (apMidP2 - apFR2))
+        apFR1 = apFRlast + (apFRTC * (apRatio - apFRlast))
 
         ' The threshold is a percentage of the smoothed ratio. Example: FR 2.05 with a threshold
         ' of 5 gives bands 1.9475 and 2.1525.
-        apLoP2 = apFR1 * (1 - (apThreshold / 100))
-        apHiP2 = apFR1 * (1 + (apThreshold / 100))
-
-        apTrd = ((apSig / 100) * apFR1)
+        apLoBand = apFR1 * (1 - (apThreshold / 100))
+        apHiBand = apFR1 * (1 + (apThreshold / 100))
 
 
         ' This uses the prior row's value, so it must follow the row read. While that value stays
         ' at or below 10, the lock is reset to 5 on every call.
-        If apVal1 <= 10.0 Then
+        If apVallast <= 10.0 Then
 
-            DaysLocked = 5
+            DaysLocked = apDaysLockedValue
 
         End If
 
         ' The lock must be set before this choice so that a fresh lock applies to this same row.
         ' When unlocked, the sign of the prior JDSU shares picks the state: zero is flat, positive
         ' is long ratio and negative is short ratio.
-        If DaysLocked > 0 Then apFR3 = 1
-        If ((apQtyJDlast = 0) And (DaysLocked = 0)) = True Then apFR3 = 2
-        If ((apQtyJDlast > 0) And (DaysLocked = 0)) = True Then apFR3 = 3
-        If ((apQtyJDlast < 0) And (DaysLocked = 0)) = True Then apFR3 = 4
+        If DaysLocked > 0 Then apCase = 1
+        If ((apQtyJDlast = 0) And (DaysLocked = 0)) = True Then apCase = 2
+        If ((apQtyJDlast > 0) And (DaysLocked = 0)) = True Then apCase = 3
+        If ((apQtyJDlast < 0) And (DaysLocked = 0)) = True Then apCase = 4
 
-        Select Case apFR3
+        Select Case apCase
 
             Case 1
 
@@ -220,20 +189,20 @@ Partial Public Class Form1
 
                 ' When flat, the position opens only at or beyond a band. Strictly inside both
                 ' bands it stays all cash.
-                If (apMidP2 > apLoP2) And (apMidP2 < apHiP2) Then apTmp = 1
+                If (apRatio > apLoBand) And (apRatio < apHiBand) Then apAction = 1
 
-                If (apMidP2 <= apLoP2) Then apTmp = 2
+                If (apRatio <= apLoBand) Then apAction = 2
 
-                If (apMidP2 >= apHiP2) Then apTmp = 3
+                If (apRatio >= apHiBand) Then apAction = 3
 
-                Select Case apTmp
+                Select Case apAction
 
                     Case 1
 
                         apQtyJD = 0
                         apQtyNT = 0
                         apCash = apCashlast
-                        apVal = apVal1
+                        apVal = apVallast
                         apStr = "100% Cash"
                         ForCol = Color.Black
                         BackCol = Color.Honeydew
@@ -260,7 +229,6 @@ Partial Public Class Form1
                         ForCol = Color.Red
                         BackCol = Color.LightCyan
 
-                        apLoThreshold = apLoP2
                         ' Exit levels are fixed here at entry and kept in fields, not recomputed
                         ' each day. The profit target is the fair ratio on the opening day.
                         NeutralToCloseLongForGain = apFR1
@@ -268,7 +236,7 @@ Partial Public Class Form1
                         ' The stop is the target mirrored about the entry ratio, so it sits as far
                         ' below the entry as the target sits above. Example: FR 2.05 with entry
                         ' 1.9 gives 1.75.
-                        VeryLowToCloseLongForLoss = (2 * apMidP2) - (apFR1)
+                        VeryLowToCloseLongForLoss = (2 * apRatio) - (apFR1)
 
 
                     Case 3
@@ -292,12 +260,11 @@ Partial Public Class Form1
                         ForCol = Color.Red
                         BackCol = Color.Beige
 
-                        apHiThreshold = apHiP2
                         NeutralToCloseShortForGain = apFR1
 
                         ' The stop sits as far above the entry as the target sits below. Example:
                         ' FR 2.05 with entry 2.2 gives 2.35.
-                        VeryHighToCloseShortForLoss = (2 * apMidP2) - (apFR1)
+                        VeryHighToCloseShortForLoss = (2 * apRatio) - (apFR1)
 
                 End Select
 
@@ -305,19 +272,19 @@ Partial Public Class Form1
 
                 ' These compare against the levels set when the long opened. They do not use
                 ' today's bands.
-                If (apMidP2 > VeryLowToCloseLongForLoss) And (apMidP2 < NeutralToCloseLongForGain) Then
-                    apTmp = 1
+                If (apRatio > VeryLowToCloseLongForLoss) And (apRatio < NeutralToCloseLongForGain) Then
+                    apAction = 1
                 End If
 
-                If (apMidP2 >= NeutralToCloseLongForGain) Then
-                    apTmp = 2
+                If (apRatio >= NeutralToCloseLongForGain) Then
+                    apAction = 2
                 End If
 
-                If (apMidP2 <= VeryLowToCloseLongForLoss) Then
-                    apTmp = 3
+                If (apRatio <= VeryLowToCloseLongForLoss) Then
+                    apAction = 3
                 End If
 
-                Select Case apTmp
+                Select Case apAction
 
                     Case 1
 
@@ -376,31 +343,27 @@ Partial Public Class Form1
 
                         ' A stop-loss exit locks trading for 5 days. The shares are now zero, so
                         ' the state after the lock is flat.
-                        DaysLocked = apSig1
+                        DaysLocked = apDaysLockedValue
 
                 End Select
 
 
             Case 4
 
-                apLoP3 = NeutralToCloseShortForGain
-                apHiP3 = VeryHighToCloseShortForLoss
-
-
                 ' These compare against the levels set when the short opened.
-                If (apMidP2 > NeutralToCloseShortForGain) And (apMidP2 < VeryHighToCloseShortForLoss) Then
-                    apTmp = 1
+                If (apRatio > NeutralToCloseShortForGain) And (apRatio < VeryHighToCloseShortForLoss) Then
+                    apAction = 1
                 End If
 
-                If (apMidP2 <= NeutralToCloseShortForGain) Then
-                    apTmp = 2
+                If (apRatio <= NeutralToCloseShortForGain) Then
+                    apAction = 2
                 End If
 
-                If (apMidP2 >= VeryHighToCloseShortForLoss) Then
-                    apTmp = 3
+                If (apRatio >= VeryHighToCloseShortForLoss) Then
+                    apAction = 3
                 End If
 
-                Select Case apTmp
+                Select Case apAction
 
                     Case 1
 
@@ -453,7 +416,7 @@ Partial Public Class Form1
                         ForCol = Color.Red
                         BackCol = Color.Yellow
 
-                        DaysLocked = apSig1
+                        DaysLocked = apDaysLockedValue
 
                 End Select
 
@@ -464,10 +427,10 @@ Partial Public Class Form1
 
         ' Ratio, bands and fair ratio are returned in every state, so the FR chain of the
         ' following row keeps going through locks and holds.
-        apDR = apMidP2
-        apLo = apLoP2
+        apDR = apRatio
+        apLo = apLoBand
         apFR = apFR1
-        apHi = apHiP2
+        apHi = apHiBand
 
         ' The exit levels and lock count live only in fields, so they are saved on every call to
         ' carry them to the next run.
