@@ -42,16 +42,16 @@ Partial Public Class Form1
         Const MyNewLine As String = vbLf
         Const MyDelimeter As String = ","
 
-        Dim ANTCsv As System.IO.StreamReader
+        Dim ACsvReader As System.IO.StreamReader
 
         Dim ANT As Array
 
-        Dim ArrayAAdate As System.Collections.ArrayList
         Dim ArrayANTdate As System.Collections.ArrayList
+        Dim ArrayANTAdj As System.Collections.ArrayList
         Dim ArrayANT As System.Collections.ArrayList
 
-        ArrayAAdate = New Collections.ArrayList
         ArrayANTdate = New Collections.ArrayList
+        ArrayANTAdj = New Collections.ArrayList
         ArrayANT = New Collections.ArrayList
 
         Dim AJDSU As Array
@@ -71,10 +71,10 @@ Partial Public Class Form1
         Dim AmyString As String
         Dim Amyindex As Integer
 
-        Dim AindexANTdate As Integer
+        Dim AlastIndexANT As Integer
         Dim AindexANT As Integer
 
-        Dim AindexJDSUdate As Integer
+        Dim AlastIndexJDSU As Integer
 
         Dim Temp_Date As String
         Dim Temp_NTClose As String
@@ -93,13 +93,13 @@ Partial Public Class Form1
         Apath = "C:\dbLongShortSignal\Temp_csv\NT.csv"
 
         Try
-            ANTCsv = System.IO.File.OpenText(Apath)
+            ACsvReader = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             Return False
         End Try
 
-        AfileLines = ANTCsv.ReadToEnd()
-        ANTCsv.Close()
+        AfileLines = ACsvReader.ReadToEnd()
+        ACsvReader.Close()
 
         ' Lines are split on vbLf only. The loop stops one short of the last piece, so text after
         ' the final line feed is never read. Each line needs at least seven comma fields, or
@@ -109,16 +109,12 @@ Partial Public Class Form1
             AmyString = AfileLinesSplit(Amyindex)
             ANT = Split(AmyString, MyDelimeter)
             ' Field 0 is kept as the date, field 4 as the close and field 6 as the adjusted close.
-            ArrayAAdate.Add(ANT(0))
+            ArrayANTdate.Add(ANT(0))
             ArrayANT.Add(ANT(4))
-            ArrayANTdate.Add(ANT(6))
+            ArrayANTAdj.Add(ANT(6))
         Next Amyindex
 
-        AindexANTdate = UBound(AfileLinesSplit) - 1
-        For AindexANT = AindexANTdate To 1 Step -1
-            Temp_NTClose = ArrayAAdate.Item(AindexANT)
-            Temp_NTClose = ArrayANT.Item(AindexANT)
-        Next AindexANT
+        AlastIndexANT = UBound(AfileLinesSplit) - 1
 
         ' Load .csv file into cells.
         ' JDSU second.
@@ -126,13 +122,13 @@ Partial Public Class Form1
         Apath = "C:\dbLongShortSignal\Temp_csv\JDSU.csv"
 
         Try
-            ANTCsv = System.IO.File.OpenText(Apath)
+            ACsvReader = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             Return False
         End Try
 
-        AfileLines = ANTCsv.ReadToEnd()
-        ANTCsv.Close()
+        AfileLines = ACsvReader.ReadToEnd()
+        ACsvReader.Close()
 
         AfileLinesSplit = Split(AfileLines, MyNewLine)
         For Amyindex = 0 To UBound(AfileLinesSplit) - 1
@@ -143,20 +139,20 @@ Partial Public Class Form1
             ArrayJDSUAdj.Add(AJDSU(6))
         Next Amyindex
 
-        AindexJDSUdate = UBound(AfileLinesSplit) - 1
+        AlastIndexJDSU = UBound(AfileLinesSplit) - 1
         ' Both files must have the same number of lines, otherwise nothing is appended.
-        If AindexANTdate <> AindexJDSUdate Then
+        If AlastIndexANT <> AlastIndexJDSU Then
             Success = False
         Else
             ' Set before the loop. It is read after each Button4 call, and a False value ends the
             ' run.
             GlobalAppendSuccess = True
             ' NT is first because it has the trading history.
-            For AindexANT = AindexANTdate To 1 Step -1
+            For AindexANT = AlastIndexANT To 1 Step -1
                 Try
-                    Temp_Date = ArrayAAdate.Item(AindexANT)
+                    Temp_Date = ArrayANTdate.Item(AindexANT)
                     Temp_NTClose = ArrayANT.Item(AindexANT)
-                    Temp_NTAdjClose = ArrayANTdate.Item(AindexANT)
+                    Temp_NTAdjClose = ArrayANTAdj.Item(AindexANT)
                     Temp_JDSUDate = ArrayJDSUdate.Item(AindexANT)
                     Temp_JDSUClose = ArrayJDSU.Item(AindexANT)
                     Temp_JDSUAdjClose = ArrayJDSUAdj.Item(AindexANT)
@@ -199,7 +195,7 @@ Done:
     ''' </summary>
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
 
-        Dim ANTCsv As System.IO.StreamReader
+        Dim ACsvReader As System.IO.StreamReader
 
         Dim ANTdelayed As Array
         Dim JDSUdelayed As Array
@@ -292,14 +288,14 @@ Done:
         Apath = "C:\dbLongShortSignal\Temp_csv\NTdelayed.csv"
 
         Try
-            ANTCsv = System.IO.File.OpenText(Apath)
+            ACsvReader = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             DownloadSuccess_NT = False
             Exit Sub
         End Try
 
-        AfileLines = ANTCsv.ReadToEnd()
-        ANTCsv.Close()
+        AfileLines = ACsvReader.ReadToEnd()
+        ACsvReader.Close()
 
         ' The quote is one comma-separated line. Field 1 is used as the price and field 2 as the
         ' date, which arrives in double quotes.
@@ -312,14 +308,14 @@ Done:
         Apath = "C:\dbLongShortSignal\Temp_csv\JDSUdelayed.csv"
 
         Try
-            ANTCsv = System.IO.File.OpenText(Apath)
+            ACsvReader = System.IO.File.OpenText(Apath)
         Catch ex As SystemException
             DownloadSuccess_JDSU = False
             Exit Sub
         End Try
 
-        AfileLines = ANTCsv.ReadToEnd()
-        ANTCsv.Close()
+        AfileLines = ACsvReader.ReadToEnd()
+        ACsvReader.Close()
 
         JDSUdelayed = Split(AfileLines, Delimeter)
         JDSUclose = JDSUdelayed(1)
@@ -332,7 +328,7 @@ Done:
         ' Delete temp .csv files.
 
         Dim NewDateStr As String
-        Dim TempDate As Object
+        Dim DateLength As Object
 
         Dim NewPriceDate As Date
 
@@ -355,8 +351,8 @@ Done:
         ' Drops the first and last character, so a 10-character value with its quotes becomes 8
         ' characters.
         NewDateStr = Mid(NewDateStr, 2)
-        TempDate = Len(NewDateStr)
-        NewDateStr = Mid(NewDateStr, 1, TempDate - 1)
+        DateLength = Len(NewDateStr)
+        NewDateStr = Mid(NewDateStr, 1, DateLength - 1)
 
         NewPriceDate = Date.ParseExact(NewDateStr, "M/d/yyyy", Globalization.CultureInfo.InvariantCulture)
         ' Do NOT use time values.
@@ -369,9 +365,9 @@ Done:
         MyCase = 0
         Num_of_Days_Since_Trade_History_Was_Updated = 0
 
-        Dim defaultDate As Integer
+        Dim SpareDays As Integer
 
-        defaultDate = 1
+        SpareDays = 1
         ' These are calendar days, not trading days. History ending on a Friday with a Monday
         ' quote gives 3.
         Num_of_Days_Since_Trade_History_Was_Updated = DateDiff(DateInterval.DayOfYear, LastTradeHistoryDateNT, NewPriceDate)
@@ -379,22 +375,22 @@ Done:
         If DownloadSuccess_NT = False Or DownloadSuccess_JDSU = False Then
             MyCase = 1
         End If
-        ' With defaultDate at 1, a Monday quote counts as a gap only above 4 days and any other
+        ' With SpareDays at 1, a Monday quote counts as a gap only above 4 days and any other
         ' weekday only above 2. Each test overwrites MyCase, so order matters: the equal-date
         ' tests at the end win over every gap, weekend and download case.
-        If Num_of_Days_Since_Trade_History_Was_Updated > 3 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Monday Then
+        If Num_of_Days_Since_Trade_History_Was_Updated > 3 + SpareDays And NewPriceDate.DayOfWeek = DayOfWeek.Monday Then
             MyCase = 2
         End If
-        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Tuesday Then
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + SpareDays And NewPriceDate.DayOfWeek = DayOfWeek.Tuesday Then
             MyCase = 3
         End If
-        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Wednesday Then
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + SpareDays And NewPriceDate.DayOfWeek = DayOfWeek.Wednesday Then
             MyCase = 4
         End If
-        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Thursday Then
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + SpareDays And NewPriceDate.DayOfWeek = DayOfWeek.Thursday Then
             MyCase = 5
         End If
-        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + defaultDate And NewPriceDate.DayOfWeek = DayOfWeek.Friday Then
+        If Num_of_Days_Since_Trade_History_Was_Updated > 1 + SpareDays And NewPriceDate.DayOfWeek = DayOfWeek.Friday Then
             MyCase = 6
         End If
         If NewPriceDate.DayOfWeek = DayOfWeek.Saturday Then
@@ -468,38 +464,38 @@ Done:
         ' two rows, ends the handler and leaves the outputs as they were.
         On Error GoTo Done
 
-        Dim TempMyRow As String
+        Dim LastSignal As String
 
         Dim SignalAppSignal As Integer
 
         Dim CashBegin As Double
 
-        Dim NumOfUnitsDouble As Double
-        Dim NumOfUnitsStr As String
-        Dim PriceOfNTShareStr As String
-        Dim PriceOfNTShareDouble As Double
+        Dim FeePerOrderDouble As Double
+        Dim FeePerOrderStr As String
+        Dim CashStr As String
+        Dim CashDouble As Double
 
-        Dim PriceOfJDSUShareDouble As Double
-        Dim PriceOfJDSUShareStr As String
+        Dim FeePerShareDouble As Double
+        Dim FeePerShareStr As String
 
         Dim TempPriceOfNTShareDouble As Double
         Dim TempPriceOfJDSUShareDouble As Double
         Dim CostOfNTShare As Object
         Dim CostOfJDSUShare As Object
 
-        Dim Value_If_TextBox5_Is_Active As Double
-        Dim Value_If_ComboBox6_Is_Active As Double
+        Dim JDSUSharesToTrade As Double
+        Dim NTSharesToTrade As Double
 
         Dim LastRow As Integer
 
         LastRow = Me.ABTableBindingSource.Count
-        TempMyRow = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastRow - 1).Value
+        LastSignal = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", LastRow - 1).Value
 
-        NumOfUnitsStr = ComboBox5.SelectedItem
-        NumOfUnitsDouble = NumOfUnitsStr
+        FeePerOrderStr = ComboBox5.SelectedItem
+        FeePerOrderDouble = FeePerOrderStr
 
-        PriceOfJDSUShareStr = ComboBox6.SelectedItem
-        PriceOfJDSUShareDouble = PriceOfJDSUShareStr
+        FeePerShareStr = ComboBox6.SelectedItem
+        FeePerShareDouble = FeePerShareStr
 
         Dim InvestCash As Object
 
@@ -507,17 +503,17 @@ Done:
         CashBegin = 0
 
         ' ABtable should be the Trade History Table (ideally)
-        PriceOfNTShareStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 2).Value
-        PriceOfNTShareDouble = PriceOfNTShareStr
-        CashBase = PriceOfNTShareStr
+        CashStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 2).Value
+        CashDouble = CashStr
+        CashBase = CashStr
 
-        PriceOfNTShareStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 1).Value
+        CashStr = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", LastRow - 1).Value
 
         SignalAppSignal = 0
         ' Signal text must match exactly, spacing included. Any other text gives zero shares.
-        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
-        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
-        If TempMyRow = "100% Cash" Then SignalAppSignal = 3
+        If LastSignal = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If LastSignal = "Sell Ratio:Open" Then SignalAppSignal = 2
+        If LastSignal = "100% Cash" Then SignalAppSignal = 3
 
         Select Case SignalAppSignal
             Case 0
@@ -525,15 +521,15 @@ Done:
                 CashBegin = 0
             Case 1
                 ' All three signals start from the cash of the row before the last.
-                CashBegin = PriceOfNTShareDouble
+                CashBegin = CashDouble
             Case 2
-                CashBegin = PriceOfNTShareDouble
+                CashBegin = CashDouble
             Case 3
                 CashBegin = CashBase
         End Select
 
         ' The ComboBox5 amount is taken off the cash before it is split.
-        InvestCash = CashBegin - NumOfUnitsDouble
+        InvestCash = CashBegin - FeePerOrderDouble
 
         Dim today_NTclose As String
         Dim today_JDSUclose As String
@@ -543,34 +539,34 @@ Done:
         TempPriceOfNTShareDouble = today_NTclose
         TempPriceOfJDSUShareDouble = today_JDSUclose
         ' ComboBox6 is added to each close as a per-share cost.
-        CostOfNTShare = TempPriceOfNTShareDouble + PriceOfJDSUShareDouble
-        CostOfJDSUShare = TempPriceOfJDSUShareDouble + PriceOfJDSUShareDouble
+        CostOfNTShare = TempPriceOfNTShareDouble + FeePerShareDouble
+        CostOfJDSUShare = TempPriceOfJDSUShareDouble + FeePerShareDouble
 
         SignalAppSignal = 0
-        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
-        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
-        If TempMyRow = "100% Cash" Then SignalAppSignal = 3
+        If LastSignal = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If LastSignal = "Sell Ratio:Open" Then SignalAppSignal = 2
+        If LastSignal = "100% Cash" Then SignalAppSignal = 3
 
         Select Case SignalAppSignal
             Case 0
                 'Do_Nothing
-                Value_If_ComboBox6_Is_Active = 0
-                Value_If_TextBox5_Is_Active = 0
+                NTSharesToTrade = 0
+                JDSUSharesToTrade = 0
             Case 1, 2, 3
                 ' Half of the cash goes to each leg. With 10,000 cash, 0 from ComboBox5, and an NT
                 ' close of 4.90 plus 0.10 cost, the count is 5,000 / 5.00 = 1,000 shares.
-                Value_If_ComboBox6_Is_Active = (0.5 * InvestCash) / (CostOfNTShare)
-                Value_If_TextBox5_Is_Active = (0.5 * InvestCash) / (CostOfJDSUShare)
+                NTSharesToTrade = (0.5 * InvestCash) / (CostOfNTShare)
+                JDSUSharesToTrade = (0.5 * InvestCash) / (CostOfJDSUShare)
         End Select
 
         ' Cash below the ComboBox5 amount would give negative counts, so they are floored at 0.
-        If Value_If_ComboBox6_Is_Active < 0 Then Value_If_ComboBox6_Is_Active = 0
-        If Value_If_TextBox5_Is_Active < 0 Then Value_If_TextBox5_Is_Active = 0
+        If NTSharesToTrade < 0 Then NTSharesToTrade = 0
+        If JDSUSharesToTrade < 0 Then JDSUSharesToTrade = 0
 
         ' Generate Sell Short Text for Number_of_units
         SignalAppSignal = 0
-        If TempMyRow = "Buy Ratio: Open" Then SignalAppSignal = 1
-        If TempMyRow = "Sell Ratio:Open" Then SignalAppSignal = 2
+        If LastSignal = "Buy Ratio: Open" Then SignalAppSignal = 1
+        If LastSignal = "Sell Ratio:Open" Then SignalAppSignal = 2
 
         Select Case SignalAppSignal
             Case 0
@@ -595,8 +591,8 @@ Done:
 
         ' Shows one decimal with thousands separators, so 1000 becomes "1,000.0". The NT count
         ' goes to TextBox27 and the JDSU count to TextBox28.
-        TextBox27.Text = Format(Value_If_ComboBox6_Is_Active, "###,###,###,###,##0.0")
-        TextBox28.Text = Format(Value_If_TextBox5_Is_Active, "###,###,###,###,##0.0")
+        TextBox27.Text = Format(NTSharesToTrade, "###,###,###,###,##0.0")
+        TextBox28.Text = Format(JDSUSharesToTrade, "###,###,###,###,##0.0")
         Exit Sub
 
 Done:
@@ -609,7 +605,7 @@ Done:
     ''' </summary>
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
 
-        Const Prices_Day As Double = 0.01
+        Const delta As Double = 0.01
 
         Dim ADate As Date
         Dim HoldFunctionalDate As Date
@@ -619,63 +615,61 @@ Done:
         Dim Today_NTAdjClose As String
         Dim Prices_NTAdjClose As Double
         Dim Today_JDSUClose As String
-        Dim Prices_JDSU As Double
+        Dim Prices_JDSUClose As Double
         Dim Today_JDSUAdjClose As String
         Dim Prices_JDSUAdjClose As Double
 
-        Dim Durable_Index As Integer
-        Dim IterateDate As String
-        Dim Err_boolean_for_count_maths As Boolean
+        Dim LastSpace As Integer
+        Dim DateText As String
+        Dim IsSpace As Boolean
 
         Dim LastRow As Integer
-        Dim LastRow2 As Integer
-        LastRow2 = Me.ABTableBindingSource.Count - 1
-        LastRow = LastRow2 + 1
+        LastRow = Me.ABTableBindingSource.Count
         ' Preserve day and time information.
         HoldFunctionalDate = DateTimePicker4.Value
         ADate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
         ' Do NOT use time values.
         ADate = ADate.Date
-        IterateDate = ADate.ToString
-        Durable_Index = 0
+        DateText = ADate.ToString
+        LastSpace = 0
 
         ' Finds the last space among the first 15 characters of the date text. The text is then
         ' cut just before it, which drops the time part. If those 15 characters hold no space,
-        ' Durable_Index stays 0 and nothing is kept.
-        Err_boolean_for_count_maths = Mid(IterateDate, 1, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 0
-        Err_boolean_for_count_maths = Mid(IterateDate, 2, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 1
-        Err_boolean_for_count_maths = Mid(IterateDate, 3, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 2
-        Err_boolean_for_count_maths = Mid(IterateDate, 4, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 3
-        Err_boolean_for_count_maths = Mid(IterateDate, 5, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 4
-        Err_boolean_for_count_maths = Mid(IterateDate, 6, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 5
-        Err_boolean_for_count_maths = Mid(IterateDate, 7, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 6
-        Err_boolean_for_count_maths = Mid(IterateDate, 8, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 7
-        Err_boolean_for_count_maths = Mid(IterateDate, 9, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 8
-        Err_boolean_for_count_maths = Mid(IterateDate, 10, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 9
-        Err_boolean_for_count_maths = Mid(IterateDate, 11, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 10
-        Err_boolean_for_count_maths = Mid(IterateDate, 12, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 11
-        Err_boolean_for_count_maths = Mid(IterateDate, 13, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 12
-        Err_boolean_for_count_maths = Mid(IterateDate, 14, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 13
-        Err_boolean_for_count_maths = Mid(IterateDate, 15, 1) = " "
-        If Err_boolean_for_count_maths = True Then Durable_Index = 14
+        ' LastSpace stays 0 and nothing is kept.
+        IsSpace = Mid(DateText, 1, 1) = " "
+        If IsSpace = True Then LastSpace = 0
+        IsSpace = Mid(DateText, 2, 1) = " "
+        If IsSpace = True Then LastSpace = 1
+        IsSpace = Mid(DateText, 3, 1) = " "
+        If IsSpace = True Then LastSpace = 2
+        IsSpace = Mid(DateText, 4, 1) = " "
+        If IsSpace = True Then LastSpace = 3
+        IsSpace = Mid(DateText, 5, 1) = " "
+        If IsSpace = True Then LastSpace = 4
+        IsSpace = Mid(DateText, 6, 1) = " "
+        If IsSpace = True Then LastSpace = 5
+        IsSpace = Mid(DateText, 7, 1) = " "
+        If IsSpace = True Then LastSpace = 6
+        IsSpace = Mid(DateText, 8, 1) = " "
+        If IsSpace = True Then LastSpace = 7
+        IsSpace = Mid(DateText, 9, 1) = " "
+        If IsSpace = True Then LastSpace = 8
+        IsSpace = Mid(DateText, 10, 1) = " "
+        If IsSpace = True Then LastSpace = 9
+        IsSpace = Mid(DateText, 11, 1) = " "
+        If IsSpace = True Then LastSpace = 10
+        IsSpace = Mid(DateText, 12, 1) = " "
+        If IsSpace = True Then LastSpace = 11
+        IsSpace = Mid(DateText, 13, 1) = " "
+        If IsSpace = True Then LastSpace = 12
+        IsSpace = Mid(DateText, 14, 1) = " "
+        If IsSpace = True Then LastSpace = 13
+        IsSpace = Mid(DateText, 15, 1) = " "
+        If IsSpace = True Then LastSpace = 14
 
-        IterateDate = Mid(IterateDate, 1, Durable_Index)
+        DateText = Mid(DateText, 1, LastSpace)
 
-        DateTimePicker4.Value = IterateDate
+        DateTimePicker4.Value = DateText
 
         Today_NTClose = " "
         Today_JDSUClose = " "
@@ -689,23 +683,23 @@ Done:
 
         Prices_NTClose = Today_NTClose
         Prices_NTAdjClose = Today_NTAdjClose
-        Prices_JDSU = Today_JDSUClose
+        Prices_JDSUClose = Today_JDSUClose
         Prices_JDSUAdjClose = Today_JDSUAdjClose
 
-        Prices_NTClose = Prices_NTClose + Prices_Day
-        Prices_NTAdjClose = Prices_NTAdjClose + Prices_Day
+        Prices_NTClose = Prices_NTClose + delta
+        Prices_NTAdjClose = Prices_NTAdjClose + delta
         ' Str always writes a period as the decimal mark and puts a leading space before
         ' non-negative numbers, so 5.01 becomes " 5.01".
         Today_NTClose = Str(Prices_NTClose)
         Today_NTAdjClose = Str(Prices_NTAdjClose)
-        Today_JDSUClose = Str(Prices_JDSU)
+        Today_JDSUClose = Str(Prices_JDSUClose)
         Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
 
         'Simulate user entry. 1/3
         DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTClose
         DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTAdjClose
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSU
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUClose
         DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUAdjClose
 
         'Simulate user entry. 2/3
