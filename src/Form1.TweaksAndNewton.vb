@@ -28,22 +28,20 @@ Partial Public Class Form1
     Friend WithEvents Value1DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
-        Dim i As Integer
-        i = ABTableBindingSource.Count() - 1
-        Dim j As Integer
-        j = i + 1
+        Dim LastRow As Integer
+        LastRow = ABTableBindingSource.Count()
         Dim delta As Double
         delta = -0.01
         Dim DateSaver As DateTime
         DateSaver = DateTimePicker4.Value
-        Dim d1 As DateTime
-        ' j - 1 equals Count - 1, the last row. With an empty binding source the index is -1,
-        ' which the grid rejects.
-        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
-        d1 = d1.Date()
+        Dim ADate As DateTime
+        ' LastRow - 1 is the last row. With an empty binding source the index is -1, which the
+        ' grid rejects.
+        ADate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
+        ADate = ADate.Date()
 
         Dim j2 As String
-        j2 = d1.ToString
+        j2 = ADate.ToString
         Dim j5 As Integer
         j5 = 0
         ' Finds the last space within the first 15 characters of the culture-formatted date so the
@@ -73,54 +71,54 @@ Partial Public Class Form1
         DateTimePicker4.Value = j2
 
 
-        Dim n1s As String
-        n1s = " "
-        Dim n4sString As String
-        n4sString = " "
+        Dim Today_NTClose As String
+        Today_NTClose = " "
+        Dim Today_JDSUClose As String
+        Today_JDSUClose = " "
 
-        Dim n1ns As String
-        n1ns = " "
-        Dim n4nsString As String
-        n4nsString = " "
+        Dim Today_NTAdjClose As String
+        Today_NTAdjClose = " "
+        Dim Today_JDSUAdjClose As String
+        Today_JDSUAdjClose = " "
 
-        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
-        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_NTClose = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_NTAdjClose = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
-        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_JDSUClose = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_JDSUAdjClose = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        Dim n1 As Double
-        n1 = n1s
-        Dim n1n As Double
-        n1n = n1ns
+        Dim Prices_NTClose As Double
+        Prices_NTClose = Today_NTClose
+        Dim Prices_NTAdjClose As Double
+        Prices_NTAdjClose = Today_NTAdjClose
 
-        Dim n4 As Double
-        n4 = n4sString
-        Dim n4n As Double
-        n4n = n4nsString
+        Dim Prices_JDSUClose As Double
+        Prices_JDSUClose = Today_JDSUClose
+        Dim Prices_JDSUAdjClose As Double
+        Prices_JDSUAdjClose = Today_JDSUAdjClose
 
         ' Only the NT close and NT adjusted close move by delta.
-        n1 = n1 + delta
-        n1n = n1n + delta
+        Prices_NTClose = Prices_NTClose + delta
+        Prices_NTAdjClose = Prices_NTAdjClose + delta
 
         ' Str always writes a period as the decimal separator and a leading space for non-negative
         ' numbers, so Str(12.34) gives " 12.34", which Button4_Click reads back with Val. The grid
         ' cells take the numbers themselves, the JDSU values unchanged.
-        n1s = Str(n1)
-        n1ns = Str(n1n)
-        n4sString = Str(n4)
-        n4nsString = Str(n4n)
+        Today_NTClose = Str(Prices_NTClose)
+        Today_NTAdjClose = Str(Prices_NTAdjClose)
+        Today_JDSUClose = Str(Prices_JDSUClose)
+        Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTClose
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTAdjClose
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUClose
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUAdjClose
 
-        TextBox2.Text = n1s
-        TextBox3.Text = n4sString
-        TextBox33.Text = n1ns
-        TextBox32.Text = n4nsString
+        TextBox2.Text = Today_NTClose
+        TextBox3.Text = Today_JDSUClose
+        TextBox33.Text = Today_NTAdjClose
+        TextBox32.Text = Today_JDSUAdjClose
 
         Button4_Click(sender, e)
         DateTimePicker4.Value = DateSaver
@@ -128,22 +126,20 @@ Partial Public Class Form1
 
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
 
-        Dim i As Integer
-        i = ABTableBindingSource.Count() - 1
-        Dim j As Integer
-        j = i + 1
+        Dim LastRow As Integer
+        LastRow = ABTableBindingSource.Count()
 
         Dim delta As Double
         ' Same steps as Button20_Click, with a step of +0.1.
         delta = 0.1
         Dim DateSaver As DateTime
         DateSaver = DateTimePicker4.Value
-        Dim d1 As DateTime
-        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
-        d1 = d1.Date()
+        Dim ADate As DateTime
+        ADate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
+        ADate = ADate.Date()
 
         Dim j2 As String
-        j2 = d1.ToString
+        j2 = ADate.ToString
         Dim j5 As Integer
         j5 = 0
         If Mid(j2, 1, 1) = " " Then j5 = 0
@@ -165,72 +161,70 @@ Partial Public Class Form1
         j2 = Mid(j2, 1, j5)
         DateTimePicker4.Value = j2
 
-        Dim n1s As String
-        n1s = " "
-        Dim n4sString As String
-        n4sString = " "
+        Dim Today_NTClose As String
+        Today_NTClose = " "
+        Dim Today_JDSUClose As String
+        Today_JDSUClose = " "
 
-        Dim n1ns As String
-        n1ns = " "
-        Dim n4nsString As String
-        n4nsString = " "
+        Dim Today_NTAdjClose As String
+        Today_NTAdjClose = " "
+        Dim Today_JDSUAdjClose As String
+        Today_JDSUAdjClose = " "
 
-        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
-        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_NTClose = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_NTAdjClose = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
-        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_JDSUClose = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_JDSUAdjClose = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        Dim n1 As Double
-        n1 = n1s
-        Dim n1n As Double
-        n1n = n1ns
+        Dim Prices_NTClose As Double
+        Prices_NTClose = Today_NTClose
+        Dim Prices_NTAdjClose As Double
+        Prices_NTAdjClose = Today_NTAdjClose
 
-        Dim n4 As Double
-        n4 = n4sString
-        Dim n4n As Double
-        n4n = n4nsString
+        Dim Prices_JDSUClose As Double
+        Prices_JDSUClose = Today_JDSUClose
+        Dim Prices_JDSUAdjClose As Double
+        Prices_JDSUAdjClose = Today_JDSUAdjClose
 
-        n1 = n1 + delta
-        n1n = n1n + delta
+        Prices_NTClose = Prices_NTClose + delta
+        Prices_NTAdjClose = Prices_NTAdjClose + delta
 
-        n1s = Str(n1)
-        n1ns = Str(n1n)
-        n4sString = Str(n4)
-        n4nsString = Str(n4n)
+        Today_NTClose = Str(Prices_NTClose)
+        Today_NTAdjClose = Str(Prices_NTAdjClose)
+        Today_JDSUClose = Str(Prices_JDSUClose)
+        Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTClose
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTAdjClose
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUClose
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUAdjClose
 
-        TextBox2.Text = n1s
-        TextBox3.Text = n4sString
-        TextBox33.Text = n1ns
-        TextBox32.Text = n4nsString
+        TextBox2.Text = Today_NTClose
+        TextBox3.Text = Today_JDSUClose
+        TextBox33.Text = Today_NTAdjClose
+        TextBox32.Text = Today_JDSUAdjClose
 
         Button4_Click(sender, e)
         DateTimePicker4.Value = DateSaver
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        Dim i As Integer
-        i = ABTableBindingSource.Count() - 1
-        Dim j As Integer
-        j = i + 1
+        Dim LastRow As Integer
+        LastRow = ABTableBindingSource.Count()
 
         Dim delta As Double
         ' Same steps as Button20_Click, with a step of -0.1.
         delta = -0.1
         Dim DateSaver As DateTime
         DateSaver = DateTimePicker4.Value
-        Dim d1 As DateTime
-        d1 = DataGridView1.Item("Date1DataGridViewTextBoxColumn", j - 1).Value
-        d1 = d1.Date()
+        Dim ADate As DateTime
+        ADate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", LastRow - 1).Value
+        ADate = ADate.Date()
 
         Dim j2 As String
-        j2 = d1.ToString
+        j2 = ADate.ToString
         Dim j5 As Integer
         j5 = 0
         If Mid(j2, 1, 1) = " " Then j5 = 0
@@ -252,50 +246,50 @@ Partial Public Class Form1
         j2 = Mid(j2, 1, j5)
         DateTimePicker4.Value = j2
 
-        Dim n1s As String
-        n1s = " "
-        Dim n4sString As String
-        n4sString = " "
+        Dim Today_NTClose As String
+        Today_NTClose = " "
+        Dim Today_JDSUClose As String
+        Today_JDSUClose = " "
 
-        Dim n1ns As String
-        n1ns = " "
-        Dim n4nsString As String
-        n4nsString = " "
+        Dim Today_NTAdjClose As String
+        Today_NTAdjClose = " "
+        Dim Today_JDSUAdjClose As String
+        Today_JDSUAdjClose = " "
 
-        n1s = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value
-        n1ns = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_NTClose = DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_NTAdjClose = DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        n4sString = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value
-        n4nsString = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value
+        Today_JDSUClose = DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value
+        Today_JDSUAdjClose = DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value
 
-        Dim n1 As Double
-        n1 = n1s
-        Dim n1n As Double
-        n1n = n1ns
+        Dim Prices_NTClose As Double
+        Prices_NTClose = Today_NTClose
+        Dim Prices_NTAdjClose As Double
+        Prices_NTAdjClose = Today_NTAdjClose
 
-        Dim n4 As Double
-        n4 = n4sString
-        Dim n4n As Double
-        n4n = n4nsString
+        Dim Prices_JDSUClose As Double
+        Prices_JDSUClose = Today_JDSUClose
+        Dim Prices_JDSUAdjClose As Double
+        Prices_JDSUAdjClose = Today_JDSUAdjClose
 
-        n1 = n1 + delta
-        n1n = n1n + delta
+        Prices_NTClose = Prices_NTClose + delta
+        Prices_NTAdjClose = Prices_NTAdjClose + delta
 
-        n1s = Str(n1)
-        n1ns = Str(n1n)
-        n4sString = Str(n4)
-        n4nsString = Str(n4n)
+        Today_NTClose = Str(Prices_NTClose)
+        Today_NTAdjClose = Str(Prices_NTAdjClose)
+        Today_JDSUClose = Str(Prices_JDSUClose)
+        Today_JDSUAdjClose = Str(Prices_JDSUAdjClose)
 
-        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", j - 1).Value = n1
-        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n1n
+        DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTClose
+        DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_NTAdjClose
 
-        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", j - 1).Value = n4
-        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", j - 1).Value = n4n
+        DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUClose
+        DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", LastRow - 1).Value = Prices_JDSUAdjClose
 
-        TextBox2.Text = n1s
-        TextBox3.Text = n4sString
-        TextBox33.Text = n1ns
-        TextBox32.Text = n4nsString
+        TextBox2.Text = Today_NTClose
+        TextBox3.Text = Today_JDSUClose
+        TextBox33.Text = Today_NTAdjClose
+        TextBox32.Text = Today_JDSUAdjClose
 
         Button4_Click(sender, e)
         DateTimePicker4.Value = DateSaver
