@@ -460,11 +460,10 @@ Partial Public Class Form1
         Dim startguess As Double
         startguess = 10000
         delta = 0.1
-        Dim fofguessplusdelta As Double
         Dim fprimeofguess As Double
         Dim guess As Double
 
-        Dim fofguess As Double
+        Dim newguess As Double
         DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", 0).Value = 0
         DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", 0).Value = 0
         DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = "10000"
@@ -474,9 +473,9 @@ Partial Public Class Form1
         Dim OutputValue As Double
         OutputValue = StringOutputValue
 
-        Dim Guess1 As String
-        Dim valGuess1 As Double
-        Dim fofguess1plusdelta As Double
+        Dim StringOutputValuefofguess As String
+        Dim OutputValuefofguess As Double
+        Dim guessplusdelta As Double
 
         guess = startguess
         ' After the last pass, row 0 and row x hold the results of the guess + delta run, not of
@@ -490,15 +489,14 @@ Partial Public Class Form1
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = CStr(guess)
 
             Call Button2_Click(Nothing, Nothing)
-            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
-            valGuess1 = Guess1
-            ' This holds the perturbed input guess + delta, not a function value.
-            fofguess1plusdelta = guess + delta
+            StringOutputValuefofguess = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            OutputValuefofguess = StringOutputValuefofguess
+            guessplusdelta = guess + delta
 
             DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", 0).Value = 0
             DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", 0).Value = 0
-            DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = CStr(fofguess1plusdelta)
-            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = CStr(fofguess1plusdelta)
+            DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = CStr(guessplusdelta)
+            DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = CStr(guessplusdelta)
 
             Call Button2_Click(Nothing, Nothing)
             Dim StringOutputValuefofguessplusdelta As String
@@ -507,11 +505,11 @@ Partial Public Class Form1
             OutputValuefofguessplusdelta = StringOutputValuefofguessplusdelta
             ' Example: guess 10000 gives 12000 and guess 10000.1 gives 12000.12, so the slope is
             ' 1.2. For a target of 15000 the next guess is 10000 + 3000 / 1.2 = 12500.
-            fprimeofguess = (OutputValuefofguessplusdelta - valGuess1) / delta
+            fprimeofguess = (OutputValuefofguessplusdelta - OutputValuefofguess) / delta
             ' If both runs give the same value, the slope is zero and guess becomes infinite or
             ' NaN.
-            fofguess = guess - (valGuess1 - RequestValue) / fprimeofguess
-            guess = fofguess
+            newguess = guess - (OutputValuefofguess - RequestValue) / fprimeofguess
+            guess = newguess
         Next
 
         Newton = guess
@@ -526,14 +524,14 @@ Partial Public Class Form1
         Dim valCash As Double
         Cash = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value
         valCash = Cash
-        Dim Guess1 As String
-        Dim valGuess1 As Double
-        Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
-        valGuess1 = Guess1
+        Dim StringOutputValue As String
+        Dim OutputValue As Double
+        StringOutputValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+        OutputValue = StringOutputValue
 
         Dim diff As Double
         Dim diff1 As Double
-        diff = valGuess1 - RequestValue
+        diff = OutputValue - RequestValue
         Dim cashadj As Double
         Dim cashadjStr As String
         ' The step direction is fixed once, from the sign of the first difference.
@@ -543,9 +541,9 @@ Partial Public Class Form1
         cashadjStr = cashadj
         DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = cashadjStr
         Call Button2_Click(Nothing, Nothing)
-        Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
-        valGuess1 = Guess1
-        diff1 = valGuess1 - RequestValue
+        StringOutputValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+        OutputValue = StringOutputValue
+        diff1 = OutputValue - RequestValue
 
         ' A step is kept only if it brings the value at row x closer to RequestValue. Otherwise
         ' the previous cash is restored and Button2_Click reruns, so the grid matches the
@@ -559,18 +557,18 @@ Partial Public Class Form1
         For x2 = 1 To 9
             Cash = DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value
             valCash = Cash
-            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
-            valGuess1 = Guess1
-            diff = valGuess1 - RequestValue
+            StringOutputValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            OutputValue = StringOutputValue
+            diff = OutputValue - RequestValue
             cashadj = valCash + adj
             cashadjStr = cashadj
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = cashadjStr
             DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = cashadjStr
 
             Call Button2_Click(Nothing, Nothing)
-            Guess1 = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
-            valGuess1 = Guess1
-            diff1 = valGuess1 - RequestValue
+            StringOutputValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", x).Value
+            OutputValue = StringOutputValue
+            diff1 = OutputValue - RequestValue
 
             If Math.Abs(diff1) >= Math.Abs(diff) Then
                 DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Cash
