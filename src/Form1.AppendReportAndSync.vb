@@ -119,7 +119,7 @@ L1:
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim LastSignal As String, Shares1 As String, Cash1 As String
+        Dim LastSignal As String, SharesNT As String, SharesJDSU As String
 
         On Error GoTo L0
 
@@ -133,24 +133,18 @@ L1:
         Dim newDate As Date, SignalNo As Integer
         newDate = DateTimePicker4.Value
 
-        Dim T1 As Double, T2 As Double 'Temp variables for user entry calculations
-        Dim D1 As Double, D2 As Double 'Temp variables for user entry calculations
-        Dim F1 As Double, F2 As Double 'Temp variables for user entry calculations
+        Dim NTClose As Double, JDSUClose As Double 'Temp variables for user entry calculations
+        Dim NTAdjClose As Double, JDSUAdjClose As Double 'Temp variables for user entry calculations
+        Dim NTAdjFactor As Double, JDSUAdjFactor As Double 'Temp variables for user entry calculations
         'Form1 value is the user entry on the form
-        T1 = Val(TextBox2.Text)
-        T2 = Val(TextBox3.Text)
-        D1 = Val(TextBox33.Text)
-        D2 = Val(TextBox32.Text)
+        NTClose = Val(TextBox2.Text)
+        JDSUClose = Val(TextBox3.Text)
+        NTAdjClose = Val(TextBox33.Text)
+        JDSUAdjClose = Val(TextBox32.Text)
         ' Val returns 0 for non-numeric text, so a blank adjusted close makes the factor Infinity
         ' or NaN rather than raising an error. For example, 20 / 10 gives a factor of 2.
-        F1 = T1 / D1
-        F2 = T2 / D2
-
-        Dim fiveRoot As Double
-        fiveRoot = GlobalFRTC
-
-        Dim threshold As Double
-        threshold = GlobalThreshold
+        NTAdjFactor = NTClose / NTAdjClose
+        JDSUAdjFactor = JDSUClose / JDSUAdjClose
 
         Dim Last_Date As Date, N As Integer 'Read from spreadsheet
         N = ABTableBindingSource.Count - 1
@@ -180,10 +174,10 @@ L1:
         If newDate = Last_Date Then SignalNo = 2
         If newDate < Last_Date Then SignalNo = 3
 
-        Shares1 = 0 : Cash1 = 0 : LastSignal = "x"
+        SharesNT = 0 : SharesJDSU = 0 : LastSignal = "x"
 
-        Me.Button2Clone(SignalNo, N + 1, newDate, T1, D1, F1, T2, D2, F2, _
-           Shares1, Cash1, _
+        Me.Button2Clone(SignalNo, N + 1, newDate, NTClose, NTAdjClose, NTAdjFactor, JDSUClose, JDSUAdjClose, JDSUAdjFactor, _
+           SharesNT, SharesJDSU, _
            Cash, Value, LastSignal, _
            DR, Lo, FRx, Hi, _
            Fore, Back)
@@ -194,7 +188,7 @@ L1:
             Case 1
 
                 ' The coloring below assumes the added row shows up in the grid at index N + 1.
-                SOLROVIODataSet.ABTable.AddABTableRow(newDate, T1, D1, F1, T2, D2, F2, Shares1, Cash1, Cash, Value, LastSignal, DR, Lo, FRx, Hi)
+                SOLROVIODataSet.ABTable.AddABTableRow(newDate, NTClose, NTAdjClose, NTAdjFactor, JDSUClose, JDSUAdjClose, JDSUAdjFactor, SharesNT, SharesJDSU, Cash, Value, LastSignal, DR, Lo, FRx, Hi)
 
                 'Color the currenty row with its signal1 color and item color
                 DataGridView1.Item("Signal1DataGridViewTextBoxColumn", N + 1).Style.ForeColor = Fore
@@ -203,16 +197,14 @@ L1:
 
             Case 2
                 ' Overwriting in place keeps exactly one row per date.
-                DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", N).Value = T1
-                DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", N).Value = D1
-                DataGridView1.Item("NTAdjFactorDataGridViewTextBoxColumn", N).Value = F1
-                DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", N).Value = T2
-                DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", N).Value = D2
-                DataGridView1.Item("JDSUAdjFactorDataGridViewTextBoxColumn", N).Value = F2
-                DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", N).Value = Shares1
-                ' Cash1 fills the DSU shares column, which is the same slot it takes in
-                ' AddABTableRow above.
-                DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", N).Value = Cash1
+                DataGridView1.Item("NTCloseDataGridViewTextBoxColumn", N).Value = NTClose
+                DataGridView1.Item("NTAdjCloseDataGridViewTextBoxColumn", N).Value = NTAdjClose
+                DataGridView1.Item("NTAdjFactorDataGridViewTextBoxColumn", N).Value = NTAdjFactor
+                DataGridView1.Item("JDSUCloseDataGridViewTextBoxColumn", N).Value = JDSUClose
+                DataGridView1.Item("JDSUAdjCloseDataGridViewTextBoxColumn", N).Value = JDSUAdjClose
+                DataGridView1.Item("JDSUAdjFactorDataGridViewTextBoxColumn", N).Value = JDSUAdjFactor
+                DataGridView1.Item("SharesNTDataGridViewTextBoxColumn", N).Value = SharesNT
+                DataGridView1.Item("SharesDSUDataGridViewTextBoxColumn", N).Value = SharesJDSU
                 DataGridView1.Item("Cash1DataGridViewTextBoxColumn", N).Value = Cash
                 DataGridView1.Item("Value1DataGridViewTextBoxColumn", N).Value = Value
                 DataGridView1.Item("Signal1DataGridViewTextBoxColumn", N).Value = LastSignal
@@ -322,7 +314,6 @@ L1:
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
 
         Dim newDatetrd As Date
-        Dim TimeLine As Integer 'Years provided in the combobox3
         Dim Year1 As Integer, Month1 As Integer, Day1 As Integer, Year2 As Integer
 
         'Protect MyDate variable by copying the DateTimePicker6.value to a local variable
@@ -342,7 +333,6 @@ L1:
 
         ' Non-numeric text here raises an InvalidCastException, because this sub has no handler.
         Year2 = ComboBox3.Text
-        TimeLine = Year1 - Year2
 
         'Return to calendar normal date faster
         newDatetrd = DateSerial(Year1 - Year2, Month1, Day1)
@@ -363,12 +353,12 @@ L1:
         Dim IdxFirst As Integer, IdxFirstDate As Date
 
         Dim IdxFirstValue As Double, CHIdxPrice As Double
-        Dim IdxFactor As Double, CHPRX As Double, DailySum As Double
+        Dim IdxFactor As Double, CHPRX As Double, CHPercentChange As Double
         Dim LastValue As Double, FirstValue As Double, ARR As Double
         Dim idxFirst_Row As Integer
         Dim idxLast_Row As Integer
         'Bug fix: db does not like dates with time stamp
-        Dim dateToRaw As Date, dateFromRaw As Date
+        Dim dateFromRaw As Date, dateToRaw As Date
         Dim dateFrom As Date, dateTo As Date
 
 
@@ -404,10 +394,10 @@ L1:
         ' The loop does not stop at the first match, so if a date appears twice, the last matching
         ' row is used. The TO search below behaves the same way.
         For idxFirst_Row = 0 To IdxRows - 1
-            dateToRaw = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idxFirst_Row).Value
+            dateFromRaw = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idxFirst_Row).Value
             'SEE comments above on dates stamps...Bug fix: db does not like dates with time stamp
-            dateToRaw = dateToRaw.Date
-            If dateFrom = dateToRaw Then
+            dateFromRaw = dateFromRaw.Date
+            If dateFrom = dateFromRaw Then
                 FoundFromDate = True : IdxFirst = idxFirst_Row
             End If
         Next
@@ -419,9 +409,9 @@ L1:
         FoundToDate = False
         For idxLast_Row = 0 To IdxRows - 1
             'Bug fix: db does not like dates with time stamp
-            dateFromRaw = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idxLast_Row).Value
-            dateFromRaw = dateFromRaw.Date
-            If dateTo = dateFromRaw Then
+            dateToRaw = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idxLast_Row).Value
+            dateToRaw = dateToRaw.Date
+            If dateTo = dateToRaw Then
                 FoundToDate = True : IdxLast = idxLast_Row
             End If
         Next
@@ -458,8 +448,8 @@ L1:
         TextBox17.Text = Format(ARR, "###,###,###,##0.00")
 
         'Calculate the percent change with the block adjustment factor
-        DailySum = 100 * (CHPRX / FirstValue) - 100
-        TextBox21.Text = Format(DailySum, "###,###,###,##0.00")
+        CHPercentChange = 100 * (CHPRX / FirstValue) - 100
+        TextBox21.Text = Format(CHPercentChange, "###,###,###,##0.00")
 
         'Calculate the YR variable for the compounded return calculation
         'Working in calendar days is easier because the terminating or beginning weekend/holiday days are lost.
@@ -473,7 +463,7 @@ L1:
 
         'Calculate the amount of time the portfolios were at 100% cash
         'When a portfolio is positioned at 100% cash (per snapshot), the shares are zero
-        Dim NT_Shares As Double, JDSU_Shares As Double, sum5 As Double
+        Dim NT_Shares As Double, JDSU_Shares As Double, SignalCount As Double
 
         Dim cashSum As Double
         cashSum = 0
@@ -493,32 +483,32 @@ L1:
         TextBox25.Text = Format(percent100Cash, "##0.000")
         TextBox31.Text = Format(percentInvested, "##0.000")
 
-        Dim TEST_Out, stringChopped As String
+        Dim SignalText, stringChopped As String
         'Add one to IdxFirst to catch buys, sells and closed signals (no hold signals allowed in the calculation)
-        TEST_Out = "x"
-        sum5 = 0
+        SignalText = "x"
+        SignalCount = 0
 
         ' The scan starts one row after IdxFirst, so a signal on the FROM row itself is not
         ' counted. Only texts starting with "Buy", "Sel" or "Clo" count; Hold, Locked and 100%
         ' Cash rows do not.
         For IdxRow = IdxFirst + 1 To IdxLast
-            TEST_Out = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", IdxRow).Value
-            stringChopped = Mid(TEST_Out, 1, 3)
+            SignalText = DataGridView1.Item("Signal1DataGridViewTextBoxColumn", IdxRow).Value
+            stringChopped = Mid(SignalText, 1, 3)
             If _
                 stringChopped = "Buy" Or _
                stringChopped = "Sel" Or _
                stringChopped = "Clo" Then
 
-                sum5 = sum5 + 1
+                SignalCount = SignalCount + 1
             End If
         Next
 
-        Dim sum5Test As Double
+        Dim SignalsPerYear As Double
         'Number of signals per year
-        sum5Test = sum5 * (365.2425) / (IdxLast - IdxFirst + 1)
+        SignalsPerYear = SignalCount * (365.2425) / (IdxLast - IdxFirst + 1)
         ' This is signals per calendar year. For example, 12 signals over YR 2 gives 6.00.
-        sum5Test = sum5 / YR
-        TextBox24.Text = Format(sum5Test, "##0.00")
+        SignalsPerYear = SignalCount / YR
+        TextBox24.Text = Format(SignalsPerYear, "##0.00")
 
         Dim Top1 As Double, Bottom1 As Double
 
@@ -614,18 +604,18 @@ L1:
         If Len(MaskedTextBox2.Text) = 0 Then MessageBox.Show("Input box does not have valid data") : Exit Sub
 
         'Check data's integrity.
-        Dim temp_now As Double
+        Dim RequestValue As Double
         Try
-            temp_now = Double.Parse(MaskedTextBox2.Text)
+            RequestValue = Double.Parse(MaskedTextBox2.Text)
         Catch ex As Exception
             MessageBox.Show("Re-set value must between 100.00 and 10,000,000.00. Alphabetic characters are not permitted.")
             Exit Sub
         End Try
 
         ' An out-of-range value is replaced with 10000.00 before the message is shown.
-        If MaskedTextBox2.Text = "" Or temp_now < 100 Or temp_now > 10000000 Then MaskedTextBox2.Text = "10000.00" : MessageBox.Show("Re-set value must between 100.00 and 10,000,000.00. Alphabetic characters are not permitted.") : Exit Sub
+        If MaskedTextBox2.Text = "" Or RequestValue < 100 Or RequestValue > 10000000 Then MaskedTextBox2.Text = "10000.00" : MessageBox.Show("Re-set value must between 100.00 and 10,000,000.00. Alphabetic characters are not permitted.") : Exit Sub
 
-        temp_now = Double.Parse(MaskedTextBox2.Text)
+        RequestValue = Double.Parse(MaskedTextBox2.Text)
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
@@ -640,14 +630,14 @@ L1:
         If SyncDate < FirstDate Or SyncDate > LastDate Then MessageBox.Show("Date outside database range.") : Exit Sub
 
         'Check to see if the selected date is in the database
-        Dim T As Date, rowFound As Boolean, idx As Integer
+        Dim RowDate As Date, rowFound As Boolean, idx As Integer
         Dim SyncDateRow As Integer
         rowFound = False
         For idx = 0 To n - 1
             'Bug fix: db does not like dates (had to remove dates with timestamp)
-            T = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idx).Value : T = T.Date
+            RowDate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", idx).Value : RowDate = RowDate.Date
 
-            If SyncDate = T Then rowFound = True : SyncDateRow = idx
+            If SyncDate = RowDate Then rowFound = True : SyncDateRow = idx
         Next
 
         If rowFound = False Then MessageBox.Show("Date not in database.") : Exit Sub
@@ -679,10 +669,10 @@ L1:
                 'Start from scratch
                 Call Button12_Click(sender, e)
                 Call Button2_Click(sender, e)
-                Dim value_needed, valueNeeded As Double
-                valueNeeded = DataGridView1.Item("Value1DataGridViewTextBoxColumn", SyncDateRow).Value
+                Dim value_needed, syncDateValue As Double
+                syncDateValue = DataGridView1.Item("Value1DataGridViewTextBoxColumn", SyncDateRow).Value
                 'Basis is 1000 at start
-                value_needed = (1000) * (temp_now / valueNeeded)
+                value_needed = (1000) * (RequestValue / syncDateValue)
 
                 ' A zero sync row value makes value_needed Infinity, which this upper bound
                 ' rejects. On rejection the grid keeps the 1000-basis run and the cursor is not
@@ -695,11 +685,11 @@ L1:
                 Call Button2_Click(sender, e)
 
             Case 2
-                Dim days_neededMAX As Integer
-                days_neededMAX = 6
+                Dim NewtonIterations As Integer
+                NewtonIterations = 6
 
-                Newton(SyncDateRow, temp_now, days_neededMAX)
-                Refine(SyncDateRow, temp_now)
+                Newton(SyncDateRow, RequestValue, NewtonIterations)
+                Refine(SyncDateRow, RequestValue)
 
                 Dim value_needed As Double
                 ' After Newton and Refine, row 0's value is taken as the new starting cash and
