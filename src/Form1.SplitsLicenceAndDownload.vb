@@ -4,21 +4,21 @@ Partial Public Class Form1
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
         Dim i, RowsInDataBase As Integer
-        Dim ThrowAway, DBDate, FirstDBDate, LastDBDate As Date
+        Dim SplitDate, DBDate, FirstDBDate, LastDBDate As Date
         Dim InSampleIndex As Integer
         Dim DateInDataBase As Boolean
         Dim Multiplier As Double
         Dim Temp As Double
 
-        ThrowAway = DateTimePicker3.Value
-        ThrowAway = ThrowAway.Date
+        SplitDate = DateTimePicker3.Value
+        SplitDate = SplitDate.Date
         FirstDBDate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", 0).Value
         FirstDBDate = FirstDBDate.Date
         RowsInDataBase = ABTableBindingSource.Count
         LastDBDate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", RowsInDataBase - 1).Value
         LastDBDate = LastDBDate.Date
 
-        If ThrowAway < FirstDBDate Or ThrowAway > LastDBDate Then
+        If SplitDate < FirstDBDate Or SplitDate > LastDBDate Then
             MessageBox.Show("Date outside database range.")
             Exit Sub
         End If
@@ -27,7 +27,7 @@ Partial Public Class Form1
         For i = 0 To RowsInDataBase - 1
             DBDate = DataGridView1.Item("Date1DataGridViewTextBoxColumn", i).Value
             DBDate = DBDate.Date
-            If ThrowAway = DBDate Then
+            If SplitDate = DBDate Then
                 DateInDataBase = True
                 InSampleIndex = i  'i is the row in the database table.
             End If
@@ -89,7 +89,7 @@ Partial Public Class Form1
         My.Settings.ResetInitialCashStrMS = MaskedTextBox1.Text
 
         Dim i, j As Integer
-        Dim Z As Double
+        Dim InitialCash As Double
 
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
@@ -105,7 +105,7 @@ Partial Public Class Form1
             DataGridView1.Item("Signal1DataGridViewTextBoxColumn", j).Value = "100% Cash"
         Next i
 
-        Z = 10000
+        InitialCash = 10000
         If Len(MaskedTextBox1.Text) = 0 Then
             MessageBox.Show("Initial cash must be between 0.01 and 1,000,000.00. Alphabetic characters are not permitted.")
             MaskedTextBox1.Text = "10000.00"
@@ -117,7 +117,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         Try
-            Z = Double.Parse(MaskedTextBox1.Text)
+            InitialCash = Double.Parse(MaskedTextBox1.Text)
         Catch ex As Exception
             MessageBox.Show("Initial cash must be between 0.01 and 1,000,000.00. Alphabetic characters are not permitted.")
             MaskedTextBox1.Text = "10000.00"
@@ -128,7 +128,7 @@ Partial Public Class Form1
             DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             Exit Sub
         End Try
-        If MaskedTextBox1.Text = "" Or Z < 0.01 Or Z > 1000000 Then
+        If MaskedTextBox1.Text = "" Or InitialCash < 0.01 Or InitialCash > 1000000 Then
             MessageBox.Show("Initial cash must be between 0.01 and 1,000,000.00. Alphabetic characters are not permitted.")
             MaskedTextBox1.Text = "10000.00"
             DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = "10000"
@@ -138,14 +138,14 @@ Partial Public Class Form1
             DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
             Exit Sub
         End If
-        Z = Double.Parse(MaskedTextBox1.Text)
-        If Z <= 0 Then Z = 10000
-        If Z > 1000000 Then Z = 1000000
-        MaskedTextBox1.Text = CStr(Z)
+        InitialCash = Double.Parse(MaskedTextBox1.Text)
+        If InitialCash <= 0 Then InitialCash = 10000
+        If InitialCash > 1000000 Then InitialCash = 1000000
+        MaskedTextBox1.Text = CStr(InitialCash)
         My.Settings.ResetInitialCashStrMS = MaskedTextBox1.Text
 
-        DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = Z
-        DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = Z
+        DataGridView1.Item("Cash1DataGridViewTextBoxColumn", 0).Value = InitialCash
+        DataGridView1.Item("Value1DataGridViewTextBoxColumn", 0).Value = InitialCash
 
         DataGridView1.EndEdit()
         DataGridView1.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
