@@ -371,7 +371,7 @@ Partial Public Class Form1
         QualifyNumericStr14 = True
     End Function
 
-    Private Function DownloadStockCVS(ByVal URLstr As String, ByVal Symbol As String) As Boolean
+    Private Function DownloadStockCSV(ByVal URLstr As String, ByVal Symbol As String) As Boolean
         Dim SavePathName As String
         Dim Success, WriteSuccess As Boolean
 
@@ -382,23 +382,23 @@ Partial Public Class Form1
         End If
 
         WriteSuccess = True
-        DownloadStockCVS = False
+        DownloadStockCSV = False
 
         Try
             Success = HTTPreq(URLstr, SavePathName)
             If Success Then
-                DownloadStockCVS = True
+                DownloadStockCSV = True
                 WriteSuccess = True
             End If
         Catch ex As Exception
-            DownloadStockCVS = False
+            DownloadStockCSV = False
             WriteSuccess = False
             MessageBox.Show("Unable to reach Yahoo database.")
         Finally
-            If DownloadStockCVS = False Then WriteSuccess = False
+            If DownloadStockCSV = False Then WriteSuccess = False
         End Try
 
-        DownloadStockCVS = WriteSuccess
+        DownloadStockCSV = WriteSuccess
     End Function
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
@@ -418,9 +418,9 @@ Partial Public Class Form1
             Exit Sub
         End If
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        SuccessNT = DownloadStockCVS(NTstr, "NT")
+        SuccessNT = DownloadStockCSV(NTstr, "NT")
         Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        SuccessJDSU = DownloadStockCVS(JDSUstr, "JDSU")
+        SuccessJDSU = DownloadStockCSV(JDSUstr, "JDSU")
 
         If SuccessNT = False Or SuccessJDSU = False Then
             RidFiles()
@@ -483,7 +483,7 @@ Partial Public Class Form1
         If DBDate.DayOfWeek = DayOfWeek.Sunday Then LagAdjust = 1
         DBDate = DBDate.AddDays(LagAdjust)
 
-        If DBDate.AddDays(0) > BackDate Then Return "bad"
+        If DBDate > BackDate Then Return "bad"
 
         StrMonthEndBack = CStr(BackDate.Month - 1)
         StrDayEndBack = CStr(BackDate.Day)
